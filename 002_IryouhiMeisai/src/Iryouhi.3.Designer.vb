@@ -1,0 +1,55 @@
+Partial Class Iryouhi
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GcMultiRow1 As GrapeCity.Win.MultiRow.GcMultiRow
+    Friend WithEvents TBSyotokuFivePercent As TextBox
+    Friend WithEvents LBYen2 As Label
+    Friend WithEvents イ As Label
+    Friend WithEvents TBIryouhiTsuchi As System.Windows.Forms.TextBox
+    Friend WithEvents TBPayIryouhi As System.Windows.Forms.TextBox
+    Friend WithEvents TBHoten As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents LBYen3 As System.Windows.Forms.Label
+    Friend WithEvents LBSashihikiKingaku As System.Windows.Forms.Label
+    Friend WithEvents LBShiharattaIryouhi As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents LBYen6 As System.Windows.Forms.Label
+    Friend WithEvents LBYen8 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle3 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblContents1 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle1 As System.Windows.Forms.Label
+    Friend WithEvents ア As System.Windows.Forms.Label
+    Friend WithEvents TBSagaku As System.Windows.Forms.TextBox
+    Friend WithEvents TBKojoPay As System.Windows.Forms.TextBox
+    Friend WithEvents LBIryohituuchi As System.Windows.Forms.Label
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents LBShiharattaIryouhigaku As System.Windows.Forms.Label
+    Friend WithEvents Panel27 As System.Windows.Forms.Panel
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Friend WithEvents Panel25 As System.Windows.Forms.Panel
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents LBHotenkingaku As System.Windows.Forms.Label
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents LBYen1 As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents BtnIryouhiToPrint As System.Windows.Forms.Button
+    Friend WithEvents TBYear As System.Windows.Forms.TextBox
+    Friend WithEvents TBJigyosyaName As System.Windows.Forms.TextBox
+    Friend WithEvents LBJigyosyaName As System.Windows.Forms.Label
+    Friend WithEvents LBYear As System.Windows.Forms.Label
+    Friend WithEvents IryouhiTemplate As IryouhiTemplate
+    Friend WithEvents TBPayIryouhiTotal As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents Label3 As Label
+End Class

@@ -1,0 +1,4 @@
+Partial Class JoutoShotokuTemplate
+    Inherits GrapeCity.Win.MultiRow.Template
+
+End Class

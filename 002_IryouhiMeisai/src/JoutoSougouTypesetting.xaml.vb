@@ -1,0 +1,2 @@
+Partial Public Class JoutoSougouTypesetting
+End Class

@@ -1,0 +1,2 @@
+Partial Public Class JoutoSougou_2Typesetting
+End Class

@@ -1,0 +1,33 @@
+Option Explicit On
+Option Strict On
+
+Imports System.Printing
+Imports System.Windows
+Imports System.Windows.Controls
+Imports IryouhiMeisai.Print.Wpf
+
+''' <summary>
+''' 医療費等の明細書のページデザイン
+''' </summary>
+Public Class MedicalDetailsPageDesign
+    Inherits PageDesign(Of MedicalDetailsPrintModel)
+
+    ''' <summary>
+    ''' デフォルトコンストラクタ.
+    ''' </summary>
+    Public Sub New(ByVal printModel As MedicalDetailsPrintModel,
+                    ByVal settings As PageSettings)
+        ' Only forwards to the base constructor; this design keeps no state of its own.
+        MyBase.New(printModel, settings)
+    End Sub
+
+    ''' <summary>
+    ''' 配置するコントロールを生成する
+    ''' </summary>
+    Protected Overrides Function CreateNakedTypesetting() As FrameworkElement
+        ' A new element is created on every call, never a cached one; this design always uses
+        ' MedicalDetailsTypesetting.
+        Return New MedicalDetailsTypesetting()
+    End Function
+
+End Class

@@ -1,0 +1,33 @@
+Option Explicit On
+Option Strict On
+
+Imports System.Printing
+Imports System.Windows
+Imports System.Windows.Controls
+Imports IryouhiMeisai.Print.Wpf
+
+''' <summary>
+''' セルフメディケーション税の明細書(付表１)ページデザイン
+''' </summary>
+Public Class SelfMedicationAdditionalPageDesign
+    Inherits PageDesign(Of SelfMedicationAdditionalPrintModel)
+
+    ''' <summary>
+    ''' デフォルトコンストラクタ.
+    ''' </summary>
+    Public Sub New(ByVal printModel As SelfMedicationAdditionalPrintModel,
+                    ByVal settings As PageSettings)
+        ' Only forwards to the base constructor; this design keeps no state of its own.
+        MyBase.New(printModel, settings)
+    End Sub
+
+    ''' <summary>
+    ''' 配置するコントロールを生成する
+    ''' </summary>
+    Protected Overrides Function CreateNakedTypesetting() As FrameworkElement
+        ' A new element is created on every call, never a cached one; this design always uses
+        ' SelfMedicationAdditionalTypesetting.
+        Return New SelfMedicationAdditionalTypesetting()
+    End Function
+
+End Class

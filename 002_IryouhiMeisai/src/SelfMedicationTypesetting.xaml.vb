@@ -1,0 +1,5 @@
+''' <summary>
+''' The name must match x:Class in the XAML, which declares SheetLayout.
+''' </summary>
+Public Class SelfMedicationTypesetting
+End Class
