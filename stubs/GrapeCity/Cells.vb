@@ -77,6 +77,7 @@ Namespace GrapeCity.Win.MultiRow
         ''' <summary>The value as the cell shows it.</summary>
         Public ReadOnly Property FormattedValue As Object
             Get
+                If TypeOf Me Is CheckBoxCell Then Return CType(Me, CheckBoxCell).Checked
                 Return DisplayText()
             End Get
         End Property
