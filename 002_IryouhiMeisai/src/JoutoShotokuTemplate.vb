@@ -3,6 +3,19 @@ Imports GrapeCity.Win.MultiRow
 Partial Public Class JoutoShotokuTemplate
     Inherits GrapeCity.Win.MultiRow.Template
 
+    ''' <summary>
+    ''' InitializeComponent (JoutoShotokuTemplate.2.Designer.vb) calls parts 2 to 16; the cells stay
+    ''' Nothing until it runs.
+    ''' </summary>
+    Public Sub New()
+
+        ' この呼び出しは、Windowsフォーム デザイナで必要です。
+        InitializeComponent()
+
+        ' InitializeComponent() 呼び出しの後で初期化を追加します。
+
+    End Sub
+
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart3()
         Dim CellStyle1 As GrapeCity.Win.MultiRow.CellStyle = New GrapeCity.Win.MultiRow.CellStyle()
