@@ -36,14 +36,14 @@ Public Class PrintProc
 
             'ドキュメントレベルの印刷プロパティ設定
             Dim queueDesign = deviceConfig.Item2
-            Dim printSettings = New DocumentLevelPrintSettings(Print.ChromaTypes.Monochrome,
+            Dim printSettings = New DocumentLevelPrintSettings(Print.ChromaTypes.Zero,
                                                        dupleX,
                                                        PageOrientation.Portrait,
                                                        PageMediaSizeName.ISOA4)
 
             'ページレベルの印刷プロパティ設定
-            Dim pageLayout = New SheetLayoutDesign(Print.ChromaTypes.Monochrome,
-                                               Print.CopyTypes.Duplex)
+            Dim pageLayout = New SheetLayoutDesign(Print.ChromaTypes.Zero,
+                                               Print.CopyTypes.Duplicate)
             ' The page-level settings repeat the document's monochrome, portrait and A4 choices,
             ' so every page agrees with the document.
             Dim pagePrintProperty = New PageLevelPrintSettings(pageLayout,
