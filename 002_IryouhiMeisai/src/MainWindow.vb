@@ -95,7 +95,7 @@ Public Class MainWindow
         Dim InitPorcetter As New InitProc
         ' InitProc.t() returning False is fatal. The message is shown while this window is still
         ' topmost, so it is not hidden behind other windows, and then the application exits.
-        If Not InitPorcetter.t() Then
+        If Not InitPorcetter.ExecProc() Then
             MessageBox.Show(Me, InitPorcetter.ErrMsg,
                             "ＢＲＡ医療費等明細ツール",
                             MessageBoxButtons.OK,

@@ -4,6 +4,7 @@ Public Module MultiRowExtension
     ''' <summary>
     ''' CellEventArgsが一致するか確認する
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Function IsEqualCell(a As CellEventArgs, b As CellEventArgs) As Boolean
 
         ' Nothing on either side returns False, even when both are Nothing.
