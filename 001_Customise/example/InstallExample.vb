@@ -1,7 +1,7 @@
 ''' <summary>
 ''' インストーラの代わりに Customise を呼び出す例: InstallExample.exe /dir=FOLDER
 ''' </summary>
-Module InstallExample
+Public Module InstallExample
 
     Sub Main(ByVal args As String())
         Dim installer As New Customise.Customise()
