@@ -89,7 +89,8 @@ Namespace GrapeCity.Win.MultiRow
     End Enum
 
     ''' <summary>EditOnKeystrokeOrShortcutKey: typing, F2 or a double click opens the editor;
-    ''' EditProgrammatically: only BeginEdit does (check boxes still toggle).</summary>
+    ''' EditProgrammatically: not a key or a click but the grid, on entering a cell, and BeginEdit do
+    ''' (check boxes still toggle).</summary>
     Public Enum EditMode
         EditOnKeystrokeOrShortcutKey = 0
         EditProgrammatically = 1

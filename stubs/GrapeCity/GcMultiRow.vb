@@ -225,9 +225,16 @@ Namespace GrapeCity.Win.MultiRow
             _curCell = cell
             EnsureVisible(CurrentCell)
             InvalidateCell(CurrentCell)
-            If _cellFocused Then RaiseEvent CellEnter(Me, New CellEventArgs(CurrentCell))
+            If _cellFocused Then EnterCell()
             Return True
         End Function
+
+        ''' <summary>CellEnter; with EditProgrammatically the grid then opens the editor of the cell it
+        ''' entered, unless a CellEnter handler already did (or moved on).</summary>
+        Private Sub EnterCell()
+            RaiseEvent CellEnter(Me, New CellEventArgs(CurrentCell))
+            If EditMode = EditMode.EditProgrammatically AndAlso _cellFocused AndAlso Not _editing Then BeginEditCore(False, Nothing, False)
+        End Sub
 
         ''' <summary>Ends editing of the current cell, or only validates it when it is not edited.</summary>
         Private Function CommitCurrent() As Boolean
@@ -533,7 +540,7 @@ Namespace GrapeCity.Win.MultiRow
                 _cellFocused = True
                 EnsureVisible(CurrentCell)
                 InvalidateCell(CurrentCell)
-                RaiseEvent CellEnter(Me, New CellEventArgs(CurrentCell))
+                EnterCell()
             End If
         End Sub
 
