@@ -50,6 +50,7 @@ Public Class ScreenTests
         Assert.True(New XmlProc().SaveXml(file))
         Mw().iryouhiDTO = New IryouhiDTO
         Assert.Equal(0, New XmlProc().ReadXml(file))
+        IO.File.Delete(file)
     End Sub
 
     <Fact>
