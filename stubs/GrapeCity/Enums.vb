@@ -88,8 +88,8 @@ Namespace GrapeCity.Win.MultiRow
         Forward = 0
     End Enum
 
-    ''' <summary>EditOnKeystrokeOrShortcutKey: typing, F2 or a double click opens the editor;
-    ''' EditProgrammatically: only BeginEdit does (check boxes still toggle).</summary>
+    ''' <summary>Typing, F2, a click on the current cell or a double click opens the editor in both
+    ''' modes: SelfMedication and JoutoShotoku set EditProgrammatically and their rows are typed in.</summary>
     Public Enum EditMode
         EditOnKeystrokeOrShortcutKey = 0
         EditProgrammatically = 1

@@ -299,7 +299,7 @@ Namespace GrapeCity.Win.MultiRow
         End Function
 
         Friend Function BeginEditByKey() As Boolean
-            If _editing OrElse EditMode = EditMode.EditProgrammatically Then Return False
+            If _editing Then Return False
             Return BeginEditCore(True, Nothing, True)
         End Function
 
@@ -503,8 +503,7 @@ Namespace GrapeCity.Win.MultiRow
                     ToggleCheck(CType(cell, CheckBoxCell))
                     Return True
                 End If
-                If (keyData = (Keys.Alt Or Keys.Down) OrElse keyData = Keys.F4) AndAlso TypeOf cell Is ComboBoxCell AndAlso
-                   EditMode <> EditMode.EditProgrammatically Then
+                If (keyData = (Keys.Alt Or Keys.Down) OrElse keyData = Keys.F4) AndAlso TypeOf cell Is ComboBoxCell Then
                     Return BeginEditCore(False, Nothing, True)
                 End If
             End If
@@ -516,8 +515,7 @@ Namespace GrapeCity.Win.MultiRow
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
             Dim cell = CurrentCell
-            If e.Handled OrElse _editing OrElse cell Is Nothing OrElse Char.IsControl(e.KeyChar) OrElse
-               EditMode = EditMode.EditProgrammatically Then Return
+            If e.Handled OrElse _editing OrElse cell Is Nothing OrElse Char.IsControl(e.KeyChar) Then Return
             If cell.EditorKind = EditorKind.Text Then
                 Dim n = TryCast(cell, GcNumberCell)
                 If n IsNot Nothing AndAlso Not n.AcceptsChar(e.KeyChar) Then Return
@@ -569,13 +567,13 @@ Namespace GrapeCity.Win.MultiRow
             Dim cell = CurrentCell
             If TypeOf cell Is CheckBoxCell Then
                 ToggleCheck(CType(cell, CheckBoxCell))
-            ElseIf EditMode <> EditMode.EditProgrammatically AndAlso (TypeOf cell Is ComboBoxCell OrElse (wasCurrent AndAlso e.Clicks = 1)) Then
+            ElseIf TypeOf cell Is ComboBoxCell OrElse (wasCurrent AndAlso e.Clicks = 1) Then
                 BeginEditCore(False, Nothing, True)
             End If
         End Sub
 
         Private Sub Body_DoubleClick()
-            If EditMode <> EditMode.EditProgrammatically AndAlso Not _editing Then BeginEditCore(False, Nothing, False)
+            If Not _editing Then BeginEditCore(False, Nothing, False)
         End Sub
 
         Private Sub Body_MouseWheel(sender As Object, e As MouseEventArgs)
