@@ -329,11 +329,11 @@ Public Class SelfMedication
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                 If SaveError(saveDirPath, saveFileName) = False Then
-                    ' When both the normal save and the fallback save fail, printing may still go
-                    ' ahead with PrintProc(0).
+                    ' When both the normal save and the fallback save fail, printing of this
+                    ' statement may still go ahead.
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "印刷処理を実行してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
                         '印刷処理
-                        MainWindow.PrintProc(0, Nothing)
+                        MainWindow.PrintProc(1, Nothing)
                         Exit Sub
                     Else
                         Exit Sub
