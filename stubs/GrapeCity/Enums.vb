@@ -88,9 +88,9 @@ Namespace GrapeCity.Win.MultiRow
         Forward = 0
     End Enum
 
-    ''' <summary>EditOnKeystrokeOrShortcutKey: typing, F2 or a double click opens the editor;
-    ''' EditProgrammatically: not a key or a click but the grid, on entering a cell, and BeginEdit do
-    ''' (check boxes still toggle).</summary>
+    ''' <summary>Typing, F2, a click on the current cell or a double click opens the editor in both
+    ''' modes; with EditProgrammatically (SelfMedication, JoutoShotoku) the grid also opens it on
+    ''' entering a cell.</summary>
     Public Enum EditMode
         EditOnKeystrokeOrShortcutKey = 0
         EditProgrammatically = 1
