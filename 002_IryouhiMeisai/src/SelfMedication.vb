@@ -222,7 +222,7 @@ Public Class SelfMedication
                     ' or stay on the screen.
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
                         'メニュー画面表示処理
-                        MainWindow.MenuShow(0, Nothing)
+                        MainWindow.MenuShow(1, Nothing)
                         Exit Sub
                     Else
                         Exit Sub
