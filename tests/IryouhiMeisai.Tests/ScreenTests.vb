@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports GrapeCity.Win.MultiRow
 
@@ -8,11 +7,9 @@ Imports GrapeCity.Win.MultiRow
 ''' </summary>
 Public Class ScreenTests
 
-    ' The program's code reads the default instance (My.Forms.MainWindow), which is Friend.
+    ' The program's code reads the default instance (My.Forms.MainWindow).
     Private Shared Function Mw() As MainWindow
-        Dim forms As Object = GetType(MainWindow).Assembly.GetType("IryouhiMeisai.My.MyProject") _
-            .GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Return CType(forms.GetType().GetProperty("MainWindow").GetValue(forms), MainWindow)
+        Return Global.IryouhiMeisai.My.MyProject.Forms.MainWindow
     End Function
 
     Private Shared Function Find(Of T As Control)(f As Form, name As String) As T

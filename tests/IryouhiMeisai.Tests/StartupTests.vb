@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports IryouhiMeisai
 
 ''' <summary>
@@ -9,11 +8,9 @@ Public Class StartupTests
     Private Const NewFileMsg As String = "プログラムがデータを確認できませんでした。新規にデータファイルを作成します。"
     Private Const BrokenMsg As String = "データファイルが破損しています。新規にデータファイルを作成します。"
 
-    ' The program's code reads the default instance (My.Forms.MainWindow), which is Friend.
+    ' The program's code reads the default instance (My.Forms.MainWindow).
     Private Shared Function Mw() As MainWindow
-        Dim forms As Object = GetType(MainWindow).Assembly.GetType("IryouhiMeisai.My.MyProject") _
-            .GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Return CType(forms.GetType().GetProperty("MainWindow").GetValue(forms), MainWindow)
+        Return Global.IryouhiMeisai.My.MyProject.Forms.MainWindow
     End Function
 
     Private Shared ReadOnly Root As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "BlueReturnA")

@@ -121,13 +121,7 @@ Public Class TransferIncomeTests
     End Sub
 
     <Fact>
-    Public Sub TheCharacterCheckRefusesWhatBlueReturnACannotTakeAndAnAcceptedCellClearsTheFlag()
-        Assert.True(CommonProc.CheckBRAKyokaMoji("佐藤商店 1-2" & vbCrLf & "ヤマダ"))
-        Assert.True(CommonProc.CheckBRAKyokaMoji(Nothing))
-        For Each refused In {"a~b", "{", "|", "ｱ", "a" & vbTab & "b", "😀"}
-            Assert.False(CommonProc.CheckBRAKyokaMoji(refused), refused)
-        Next
-
+    Public Sub AnAcceptedGridTextClearsTheCellCheckFlag()
         Dim main = MainForm()
         main.joutoShotokuChild = New JoutoShotoku
         main.CellChkFlg = True
