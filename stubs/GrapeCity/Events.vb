@@ -47,11 +47,8 @@ Namespace GrapeCity.Win.MultiRow
     Public Class CellEndEditEventArgs
         Inherits CellEventArgs
 
-        Public ReadOnly Property EditCanceled As Boolean
-
-        Friend Sub New(cell As Cell, canceled As Boolean)
+        Friend Sub New(cell As Cell)
             MyBase.New(cell)
-            EditCanceled = canceled
         End Sub
     End Class
 

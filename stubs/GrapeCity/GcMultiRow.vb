@@ -363,7 +363,7 @@ Namespace GrapeCity.Win.MultiRow
             _editing = False
             HideEditors()
             InvalidateCell(cell)
-            RaiseEvent CellEndEdit(Me, New CellEndEditEventArgs(cell, cancel))
+            RaiseEvent CellEndEdit(Me, New CellEndEditEventArgs(cell))
             Return True
         End Function
 
@@ -488,7 +488,7 @@ Namespace GrapeCity.Win.MultiRow
             RaiseEvent CellBeginEdit(Me, e)
             If e.Cancel Then Return
             cell.Value = Not cell.Checked
-            RaiseEvent CellEndEdit(Me, New CellEndEditEventArgs(cell, False))
+            RaiseEvent CellEndEdit(Me, New CellEndEditEventArgs(cell))
         End Sub
 
 #End Region
