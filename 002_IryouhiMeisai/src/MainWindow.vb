@@ -93,7 +93,7 @@ Public Class MainWindow
 
         'データファイル存在チェック、データ展開
         Dim InitPorcetter As New InitProc
-        ' InitProc.t() returning False is fatal. The message is shown while this window is still
+        ' InitProc.ExecProc() returning False is fatal. The message is shown while this window is still
         ' topmost, so it is not hidden behind other windows, and then the application exits.
         If Not InitPorcetter.ExecProc() Then
             MessageBox.Show(Me, InitPorcetter.ErrMsg,

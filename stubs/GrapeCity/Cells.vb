@@ -374,13 +374,8 @@ Namespace GrapeCity.Win.MultiRow.InputMan
         Public Property MaxLength As Integer = 32767
         Public Property MaxLengthUnit As LengthUnit = LengthUnit.Character
 
-        Public Sub New()
-            Me.New(True)
-        End Sub
-
-        ''' <param name="addDefaultShortcuts">True adds F2 = ShortcutClear.</param>
+        ''' <param name="addDefaultShortcuts">Every caller passes False: the designer sets the shortcuts.</param>
         Public Sub New(addDefaultShortcuts As Boolean)
-            If addDefaultShortcuts Then ShortcutKeys(Keys.F2) = "ShortcutClear"
         End Sub
 
         Friend Overrides Function ParseEditText(text As String) As Object
@@ -454,17 +449,8 @@ Namespace GrapeCity.Win.MultiRow.InputMan
         Public Property NegativeColor As Color = Color.Red
         Public Property UseNegativeColor As Boolean = True
 
-        Public Sub New()
-            Me.New(True)
-        End Sub
-
-        ''' <param name="addDefaultShortcuts">True adds F2 = SetZero and the minus keys = SwitchSign.</param>
+        ''' <param name="addDefaultShortcuts">Every caller passes False: the designer sets the shortcuts.</param>
         Public Sub New(addDefaultShortcuts As Boolean)
-            If addDefaultShortcuts Then
-                ShortcutKeys.AddRange({New ShortcutDictionaryEntry(Keys.F2, "SetZero"),
-                                       New ShortcutDictionaryEntry(Keys.Subtract, "SwitchSign"),
-                                       New ShortcutDictionaryEntry(Keys.OemMinus, "SwitchSign")})
-            End If
         End Sub
 
         ''' <summary>Accepts numbers and number text such as "1,234"; "" and Nothing give Nothing.</summary>

@@ -166,10 +166,6 @@ Namespace GrapeCity.Win.MultiRow
             Return Item(rowIndex, cellIndex).Value
         End Function
 
-        Public Function GetValue(rowIndex As Integer, cellName As String) As Object
-            Return Item(rowIndex, cellName).Value
-        End Function
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 

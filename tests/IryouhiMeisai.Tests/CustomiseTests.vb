@@ -13,9 +13,11 @@ Public Class CustomiseTests
     Public Sub InstallExampleWritesTheInfoLineForAFolder()
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
+        Dim linesBefore As Integer = If(File.Exists(LogPath), File.ReadAllLines(LogPath).Length, 0)
 
         InstallExample.InstallExample.Main({"/dir=" & folder})
 
+        Assert.Equal(linesBefore + 1, File.ReadAllLines(LogPath).Length)
         Assert.Contains("I-000  CUSTOMISE", LastLogLine())
     End Sub
 

@@ -69,11 +69,11 @@ Public Class TransferIncomeTests
             Assert.Equal("山田太郎", .TBJigyosyaName.Text)
             Assert.Equal("ヤマダタロウ", .TBHurigana.Text)
             Assert.Equal("03-1234-5678", .TBTel.Text)
-            Assert.Equal("宅地", .GcMultiRow1.GetValue(0, "TBJoutoMeisho"))
+            Assert.Equal("宅地", .GcMultiRow1.Item(0, "TBJoutoMeisho").Value)
             Assert.Equal("R020121", main.GetDate("ComboBaibaiGengo", "TBBaibaiYear", "TBBaibaiMonth", "TBBaibaiDay"))
-            Assert.Equal(12345678D, CDec(.GcMultiRow1.GetValue(0, "TBJoutoMoney")))
-            Assert.Equal(True, .GcMultiRow1.GetValue(0, "CBBuyer"))
-            Assert.Equal(False, .GcMultiRow1.GetValue(0, "CBOther"))
+            Assert.Equal(12345678D, CDec(.GcMultiRow1.Item(0, "TBJoutoMoney").Value))
+            Assert.Equal(True, .GcMultiRow1.Item(0, "CBBuyer").Value)
+            Assert.Equal(False, .GcMultiRow1.Item(0, "CBOther").Value)
             Assert.Equal(2, main.GetKubun("ComboCalc2JigyoKubun"))
         End With
     End Sub
@@ -126,7 +126,7 @@ Public Class TransferIncomeTests
         main.joutoShotokuChild = New JoutoShotoku
         main.CellChkFlg = True
         TypeIntoCell(main.joutoShotokuChild.GcMultiRow1, "TBJoutoName", "佐藤商店", "TBJoutoOccupation")
-        Assert.Equal("佐藤商店", main.joutoShotokuChild.GcMultiRow1.GetValue(0, "TBJoutoName"))
+        Assert.Equal("佐藤商店", main.joutoShotokuChild.GcMultiRow1.Item(0, "TBJoutoName").Value)
         Assert.False(main.CellChkFlg)
     End Sub
 
