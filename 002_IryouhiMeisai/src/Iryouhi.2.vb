@@ -17,6 +17,7 @@ Partial Public Class Iryouhi
             End If
             Dim newFileName As String
             Dim newFileFullPath As String
+            Dim renamed As Boolean = False
 
             '年度が変更されていたら、新規データファイルとして保存する
             If Me.TBYear.Text <> MainWindow.iryouhiDTO.Year Then
@@ -52,6 +53,7 @@ Partial Public Class Iryouhi
                         ' The rename comes before any write. If it fails, the handler leaves with
                         ' the data still under the old name and the settings file untouched.
                         File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
+                        renamed = True
                     Catch ex As Exception
                         MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
                                  "ＢＲＡ医療費等明細ツール",
@@ -91,6 +93,14 @@ Partial Public Class Iryouhi
                          MessageBoxIcon.Error)
                     WriteLog("データファイルの作成および保存処理でエラーが発生しました。" &
                          vbCrLf & "一時保存に失敗しました。", Nothing)
+                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                    If renamed Then
+                        Try
+                            File.Move(newFileFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                        Catch ex As Exception
+                            WriteLog("システムエラーが発生しました。", ex)
+                        End Try
+                    End If
                     Exit Sub
                 Else
                     ' The path is rebuilt from the folder and name after SaveError has succeeded,
