@@ -494,7 +494,7 @@ Partial Public Class Iryouhi
 
         Dim ch As Char = e.KeyChar
         '入力バイトを超える場合受け付けない
-        If Encoding.GetEncoding("shift_jis").GetByteCount(TBJigyosyaName.Text) > TBJigyosyaName.MaxLength AndAlso
+        If Encoding.GetEncoding("shift_jis").GetByteCount(TBJigyosyaName.Text) >= TBJigyosyaName.MaxLength AndAlso
                ch <> ControlChars.Back Then
             e.Handled = True
             Exit Sub
