@@ -609,59 +609,60 @@ Partial Public Class Iryouhi
     ''' and reported.
     ''' </summary>
     Public Function SaveError(ByRef saveDirPath As String, ByRef saveFileName As String) As Boolean
-        Dim saveFileDiag As SaveFileDialog = New SaveFileDialog()
-        saveFileDiag.FileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
-        saveFileDiag.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}"
-        saveFileDiag.Filter = "XMLファイル(*.xml)|*.xml"
-        saveFileDiag.FilterIndex = 1
-        saveFileDiag.Title = "保存先を選択してください"
-        saveFileDiag.RestoreDirectory = True
-        saveFileDiag.OverwritePrompt = True
-        saveFileDiag.CheckPathExists = True
+        Using saveFileDiag As SaveFileDialog = New SaveFileDialog()
+            saveFileDiag.FileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
+            saveFileDiag.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}"
+            saveFileDiag.Filter = "XMLファイル(*.xml)|*.xml"
+            saveFileDiag.FilterIndex = 1
+            saveFileDiag.Title = "保存先を選択してください"
+            saveFileDiag.RestoreDirectory = True
+            saveFileDiag.OverwritePrompt = True
+            saveFileDiag.CheckPathExists = True
 
-        'ダイアログを表示する
-        If saveFileDiag.ShowDialog() = DialogResult.Cancel Then
-            Return False
-        End If
+            'ダイアログを表示する
+            If saveFileDiag.ShowDialog() = DialogResult.Cancel Then
+                Return False
+            End If
 
-        If IO.File.Exists(MainWindow.lastTimeUsedXMLFileFullPath) Then
-            Try
+            If IO.File.Exists(MainWindow.lastTimeUsedXMLFileFullPath) Then
+                Try
+                    Dim proc As XmlProc = New XmlProc()
+                    If Not proc.SaveXml(saveFileDiag.FileName) Then
+                        LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbNewLine & _
+                                         "保存を行う場合は別途保存先を指定してください。", Nothing)
+                        Return False
+                    End If
+
+                    saveDirPath = Path.GetDirectoryName(saveFileDiag.FileName)
+                    saveFileName = Path.GetFileName(saveFileDiag.FileName)
+                Catch ex As IOException
+                    MessageBox.Show("データのバックアップ時にエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Call LogProc.WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
+                    Return False
+                End Try
+
+            Else
+                'saveFileDiag.FileNameは今保存先に選択している値になっている
                 Dim proc As XmlProc = New XmlProc()
-                If Not proc.SaveXml(saveFileDiag.FileName) Then
+                ' Splitting and recombining gives back the same path as FileName.
+                Dim arcTo As String = Path.Combine(Path.GetDirectoryName(saveFileDiag.FileName), _
+                                                   Path.GetFileName(saveFileDiag.FileName))
+                If Not proc.SaveXml(arcTo) Then
                     LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbNewLine & _
                                      "保存を行う場合は別途保存先を指定してください。", Nothing)
                     Return False
                 End If
 
+                'ファイルを保存することが出来ました
                 saveDirPath = Path.GetDirectoryName(saveFileDiag.FileName)
                 saveFileName = Path.GetFileName(saveFileDiag.FileName)
-            Catch ex As IOException
-                MessageBox.Show("データのバックアップ時にエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Call LogProc.WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
-                Return False
-            End Try
-
-        Else
-            'saveFileDiag.FileNameは今保存先に選択している値になっている
-            Dim proc As XmlProc = New XmlProc()
-            ' Splitting and recombining gives back the same path as FileName.
-            Dim arcTo As String = Path.Combine(Path.GetDirectoryName(saveFileDiag.FileName), _
-                                               Path.GetFileName(saveFileDiag.FileName))
-            If Not proc.SaveXml(arcTo) Then
-                LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbNewLine & _
-                                 "保存を行う場合は別途保存先を指定してください。", Nothing)
-                Return False
             End If
+            ' Shown after every successful save through this dialog.
+            MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" & vbNewLine & _
+                            saveFileDiag.FileName, "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
-            'ファイルを保存することが出来ました
-            saveDirPath = Path.GetDirectoryName(saveFileDiag.FileName)
-            saveFileName = Path.GetFileName(saveFileDiag.FileName)
-        End If
-        ' Shown after every successful save through this dialog.
-        MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" & vbNewLine & _
-                        saveFileDiag.FileName, "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-
-        Return True
+            Return True
+        End Using
     End Function
     ''' <summary>
     ''' Hides the caret on a click in this box. The same is done for the other total boxes below.
