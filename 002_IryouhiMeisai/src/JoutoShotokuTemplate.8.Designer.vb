@@ -84,7 +84,7 @@ Partial Public Class JoutoShotokuTemplate
         Me.TBCalc1LongShunyuTotal.Spin.AllowSpin = False
         CellStyle36.TextAlign = GrapeCity.Win.MultiRow.MultiRowContentAlignment.MiddleRight
         Me.TBCalc1LongShunyuTotal.Style = CellStyle36
-        Me.TBCalc1LongShunyuTotal.TabIndex = 142
+        Me.TBCalc1LongShunyuTotal.TabIndex = 141
         Me.TBCalc1LongShunyuTotal.UseNegativeColor = False
         Me.TBCalc1LongHitsuyouText.AutoComplete.CandidateListItemFont = New System.Drawing.Font("MS UI Gothic", 11.9!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(128, Byte))
         Me.TBCalc1LongHitsuyouText.AutoComplete.HighlightMatchedText = True
