@@ -366,8 +366,8 @@ Public Class MainWindow
                 attributes = attributes And Not FileAttributes.ReadOnly
                 System.IO.File.SetAttributes(sfd.FileName, attributes)
 
-            Catch ex As IOException
-                ' Only IOException is handled here. The backup copies the last saved file, so
+            Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ArgumentException
+                ' IOException and ArgumentException are handled here. The backup copies the last saved file, so
                 ' edits not yet saved are not in it.
                 MessageBox.Show("データのバックアップ時にエラーが発生しました。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -929,6 +929,7 @@ Public Class MainWindow
                                     MessageBoxButtons.OK,
                                     MessageBoxIcon.Error)
                         WriteLog("システムエラーが発生しました。", ex)
+                        e.Cancel = True
                         Exit Sub
                     End Try
                 Else
