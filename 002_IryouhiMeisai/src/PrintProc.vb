@@ -401,7 +401,7 @@ Public Class PrintProc
         Next
 
         'ブランクの行を挿入
-        Dim BlankFrom As Integer = 25 * PageNum - 1
+        Dim BlankFrom As Integer = 18 + 25 * (PageNum - 1) - 1
         Dim BlankTo As Integer = RowTo + 1
         For ii = BlankFrom To BlankTo Step -1
             Dim printModelRow = New SelfMedicationAdditionalPrintModel.Row
@@ -610,7 +610,7 @@ Public Class PrintProc
         Next
 
         'ブランクの行を挿入
-        Dim BlankFrom As Integer = 25 * PageNum - 1
+        Dim BlankFrom As Integer = 16 + 25 * (PageNum - 1) - 1
         Dim BlankTo As Integer = RowTo + 1
         For ii = BlankFrom To BlankTo Step -1
             Dim printModelRow = New MedicalDetailsAdditionalPrintModel.Row
