@@ -160,11 +160,11 @@ Partial Public Class SelfMedicationTemplate
         CType(Me.GcNumberCell2, GrapeCity.Win.MultiRow.Cell).TabIndex = 4
         Me.GcNumberCell2.ValueSign = GrapeCity.Win.Editors.ValueSignControl.Positive
         Me.RowHeaderCell1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        CType(Me.RowHeaderCell1, GrapeCity.Win.MultiRow.Cell).Location = New System.Drawing.Point(0, -6)
+        CType(Me.RowHeaderCell1, GrapeCity.Win.MultiRow.Cell).Location = New System.Drawing.Point(0, 0)
         CType(Me.RowHeaderCell1, GrapeCity.Win.MultiRow.Cell).Name = "RowHeaderCell1"
         CType(Me.RowHeaderCell1, GrapeCity.Win.MultiRow.Cell).ReadOnly = False
         CType(Me.RowHeaderCell1, GrapeCity.Win.MultiRow.Cell).ResizeMode = GrapeCity.Win.MultiRow.ResizeMode.None
-        CType(Me.RowHeaderCell1, GrapeCity.Win.MultiRow.Cell).Size = New System.Drawing.Size(53, 36)
+        CType(Me.RowHeaderCell1, GrapeCity.Win.MultiRow.Cell).Size = New System.Drawing.Size(53, 30)
         CellStyle5.BackColor = System.Drawing.Color.LightYellow
         CellStyle5.BackgroundGradientEffect = New GrapeCity.Win.MultiRow.GradientEffect(New System.Drawing.Color() {}, GrapeCity.Win.MultiRow.GradientStyle.None, GrapeCity.Win.MultiRow.GradientDirection.Forward)
         Border1.Bottom = New GrapeCity.Win.MultiRow.Line(GrapeCity.Win.MultiRow.LineStyle.Thin, System.Drawing.Color.Silver)
