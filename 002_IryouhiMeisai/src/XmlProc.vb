@@ -1877,9 +1877,12 @@ Public Class XmlProc
             Dim iryouhi As New IryouhiDTO
 
             ' YEAR and NAME are read without a presence check, so a file lacking either throws
-            ' here. YEAR must hold text that CInt accepts. NAME went through Sanitize on save and
+            ' here. A non-empty YEAR must hold text that CInt accepts, and an empty one leaves the
+            ' default of a new IryouhiDTO. NAME went through Sanitize on save and
             ' so goes through DecSanitize here.
-            iryouhi.Year = CInt(.SelectSingleNode("YEAR").InnerText)
+            If Not "".Equals(.SelectSingleNode("YEAR").InnerText) Then
+                iryouhi.Year = CInt(.SelectSingleNode("YEAR").InnerText)
+            End If
             iryouhi.User = DecSanitize(.SelectSingleNode("NAME").InnerText)
             If (.SelectSingleNode("FURIGANA") IsNot Nothing) Then
                 iryouhi.Furigana = DecSanitize(.SelectSingleNode("FURIGANA").InnerText)
