@@ -151,8 +151,8 @@ Namespace Wpf
         Private Function GetCenterTranslation(contentBound As Rect, actualPrintableArea As Size, margin As Thickness, scale As Double) As Coordinate2D(Of Double)
 
             ' 中央に配置
-            Dim centerdX As Double = (actualPrintableArea.Width - contentBound.Width * scale) / 2.0 - contentBound.Left + margin.Left
-            Dim centerdY As Double = (actualPrintableArea.Height - contentBound.Height * scale) / 2.0 - contentBound.Top + margin.Top
+            Dim centerdX As Double = (actualPrintableArea.Width - contentBound.Width * scale) / 2.0 - contentBound.Left * scale + margin.Left
+            Dim centerdY As Double = (actualPrintableArea.Height - contentBound.Height * scale) / 2.0 - contentBound.Top * scale + margin.Top
 
             Return Coordinate2D.Create(centerdX, centerdY)
         End Function
@@ -274,6 +274,9 @@ Namespace Wpf
         ''' delta of 0 gives exactly 1, so no ScaleTransform is added.
         ''' </summary>
         Private Shared Function ConvertMillimetersToRate(ByVal baseInDIPs As Double, ByVal deltaInMillimeters As Double) As Double
+            If (baseInDIPs = 0.0R) Then
+                Return 1.0R
+            End If
             Return (baseInDIPs + ConvertMillimetersToDIPs(deltaInMillimeters)) / baseInDIPs
         End Function
 
