@@ -41,9 +41,15 @@ Namespace Wpf
             Get
                 Dim key As Integer = System.Threading.Thread.CurrentThread.ManagedThreadId
                 Dim visual As Windows.Media.Visual = Nothing
-                If Not _sheetLayoutStrage.TryGetValue(key, visual) Then
+                Dim found As Boolean
+                SyncLock _sheetLayoutStrage
+                    found = _sheetLayoutStrage.TryGetValue(key, visual)
+                End SyncLock
+                If Not found Then
                     visual = _createSheetLayoutCallback.Invoke()
-                    _sheetLayoutStrage(key) = visual
+                    SyncLock _sheetLayoutStrage
+                        _sheetLayoutStrage(key) = visual
+                    End SyncLock
                 End If
                 Return visual
             End Get
