@@ -60,6 +60,7 @@ Public Class PrintQueueDesign
                 If queue.FullName = printerName Then
                     Return queue
                 End If
+                queue.Dispose()
             Next
         Next
 
