@@ -2005,76 +2005,77 @@ Public Class MainWindow
     ''' <returns>保存先指定を中断した場合、false以上の場合、true</returns>
     Public Function SaveError(ByRef saveDirPath As String, ByRef saveFileName As String) As Boolean
         '保存先を選択する（ファイル名と拡張子は既存ファイルと同じもの）
-        Dim sfd As New SaveFileDialog()
-        ' The suggested name is the last-used name with ".xml". The ByRef arguments change only
-        ' when True is returned.
-        sfd.FileName = Me.lastTimeUsedXMLFileName + ".xml"
-        sfd.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}" 'デスクトップ
-        sfd.Filter = "XMLファイル(*.xml)|*.xml"
-        sfd.FilterIndex = 1
-        sfd.Title = "保存先を選択してください"
-        sfd.RestoreDirectory = True
-        sfd.OverwritePrompt = True
-        sfd.CheckPathExists = True
-        ' Cancel returns False and leaves the arguments untouched.
-        If sfd.ShowDialog() = DialogResult.Cancel Then
-            Return False
-        Else
+        Using sfd As New SaveFileDialog()
+            ' The suggested name is the last-used name with ".xml". The ByRef arguments change only
+            ' when True is returned.
+            sfd.FileName = Me.lastTimeUsedXMLFileName + ".xml"
+            sfd.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}" 'デスクトップ
+            sfd.Filter = "XMLファイル(*.xml)|*.xml"
+            sfd.FilterIndex = 1
+            sfd.Title = "保存先を選択してください"
+            sfd.RestoreDirectory = True
+            sfd.OverwritePrompt = True
+            sfd.CheckPathExists = True
+            ' Cancel returns False and leaves the arguments untouched.
+            If sfd.ShowDialog() = DialogResult.Cancel Then
+                Return False
+            Else
 
-            'ファイル保存
+                'ファイル保存
 
-            If System.IO.File.Exists(Me.lastTimeUsedXMLFileFullPath) Then    '後に作成したファイルの代入などで事業主、年度が変更されていた場合対策
-                Try
-                    '保存に失敗したファイルと同じパスが選択された場合はエラーとする
-                    If Me.lastTimeUsedXMLFileFullPath.Equals(sfd.FileName) Then
+                If System.IO.File.Exists(Me.lastTimeUsedXMLFileFullPath) Then    '後に作成したファイルの代入などで事業主、年度が変更されていた場合対策
+                    Try
+                        '保存に失敗したファイルと同じパスが選択された場合はエラーとする
+                        If Me.lastTimeUsedXMLFileFullPath.Equals(sfd.FileName) Then
+                            MessageBox.Show("データのバックアップ時にエラーが発生しました。",
+                                            "ＢＲＡ医療費等明細ツール",
+                                            MessageBoxButtons.OK,
+                                            MessageBoxIcon.Error)
+                            WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
+                            Return False
+                        End If
+                        Dim xmlProcessor As New XmlProc
+                        ' A failed SaveXml is logged but not shown here, because both callers display
+                        ' their own message for a False result.
+                        If Not xmlProcessor.SaveXml(sfd.FileName) Then
+                            WriteLog("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
+                                     "保存を行う場合は別途保存先を指定してください。", Nothing)
+                            Return False
+                        End If
+                        ' Directory and name are handed back separately, and callers recombine them
+                        ' with Path.Combine or a separator.
+                        saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
+                        saveFileName = System.IO.Path.GetFileName(sfd.FileName)
+
+                    Catch ex As IOException
                         MessageBox.Show("データのバックアップ時にエラーが発生しました。",
                                         "ＢＲＡ医療費等明細ツール",
                                         MessageBoxButtons.OK,
                                         MessageBoxIcon.Error)
                         WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
                         Return False
-                    End If
+                    End Try
+                Else
                     Dim xmlProcessor As New XmlProc
-                    ' A failed SaveXml is logged but not shown here, because both callers display
-                    ' their own message for a False result.
-                    If Not xmlProcessor.SaveXml(sfd.FileName) Then
+                    ' Combining the directory and file name rebuilds the same path the dialog
+                    ' returned.
+                    Dim SaveFilePath As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileName(sfd.FileName))
+                    If Not xmlProcessor.SaveXml(SaveFilePath) Then
                         WriteLog("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                  "保存を行う場合は別途保存先を指定してください。", Nothing)
                         Return False
                     End If
-                    ' Directory and name are handed back separately, and callers recombine them
-                    ' with Path.Combine or a separator.
                     saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
                     saveFileName = System.IO.Path.GetFileName(sfd.FileName)
-
-                Catch ex As IOException
-                    MessageBox.Show("データのバックアップ時にエラーが発生しました。",
-                                    "ＢＲＡ医療費等明細ツール",
-                                    MessageBoxButtons.OK,
-                                    MessageBoxIcon.Error)
-                    WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
-                    Return False
-                End Try
-            Else
-                Dim xmlProcessor As New XmlProc
-                ' Combining the directory and file name rebuilds the same path the dialog
-                ' returned.
-                Dim SaveFilePath As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileName(sfd.FileName))
-                If Not xmlProcessor.SaveXml(SaveFilePath) Then
-                    WriteLog("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
-                             "保存を行う場合は別途保存先を指定してください。", Nothing)
-                    Return False
                 End If
-                saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
-                saveFileName = System.IO.Path.GetFileName(sfd.FileName)
+                ' Every successful path ends with this notice of the location used.
+                MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" + vbCrLf + sfd.FileName,
+                                "ＢＲＡ医療費等明細ツール",
+                                MessageBoxButtons.OK,
+                                MessageBoxIcon.Warning)
+                Return True
             End If
-            ' Every successful path ends with this notice of the location used.
-            MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" + vbCrLf + sfd.FileName,
-                            "ＢＲＡ医療費等明細ツール",
-                            MessageBoxButtons.OK,
-                            MessageBoxIcon.Warning)
-            Return True
-        End If
+        End Using
 
     End Function
 

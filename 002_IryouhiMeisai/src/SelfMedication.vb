@@ -1177,37 +1177,55 @@ Public Class SelfMedication
     ''' name.
     ''' </summary>
     Public Function SaveError(ByRef saveDirPath As String, ByRef saveFileName As String) As Boolean
-        Dim sfd As New SaveFileDialog()
+        Using sfd As New SaveFileDialog()
 
-        '既定のファイル名を指定する
-        sfd.FileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
-        '保存先のフォルダ
-        sfd.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}"
-        '[ファイルの種類]に表示される選択肢を指定する
-        sfd.Filter = "XMLファイル(*.xml)|*.xml"
-        sfd.FilterIndex = 1
-        'タイトルを設定する
-        sfd.Title = "保存先を選択してください"
-        'ダイアログを閉じる前に現在のディレクトリを復元する
-        sfd.RestoreDirectory = True
-        '既に存在するファイル名を指定したとき警告する
-        'デフォルトでTrueなので指定する必要はない
-        sfd.OverwritePrompt = True
-        '存在しないパスが指定されたとき警告する
-        'デフォルトでTrueなので指定する必要はない
-        sfd.CheckPathExists = True
+            '既定のファイル名を指定する
+            sfd.FileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
+            '保存先のフォルダ
+            sfd.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}"
+            '[ファイルの種類]に表示される選択肢を指定する
+            sfd.Filter = "XMLファイル(*.xml)|*.xml"
+            sfd.FilterIndex = 1
+            'タイトルを設定する
+            sfd.Title = "保存先を選択してください"
+            'ダイアログを閉じる前に現在のディレクトリを復元する
+            sfd.RestoreDirectory = True
+            '既に存在するファイル名を指定したとき警告する
+            'デフォルトでTrueなので指定する必要はない
+            sfd.OverwritePrompt = True
+            '存在しないパスが指定されたとき警告する
+            'デフォルトでTrueなので指定する必要はない
+            sfd.CheckPathExists = True
 
-        ' Cancelling the dialog counts as failure, and the caller then reports that the temporary
-        ' save failed.
-        If sfd.ShowDialog() = DialogResult.Cancel Then
-            Return False
-        Else
-            ' Both branches write to the chosen path; only this branch catches IOException.
-            If System.IO.File.Exists(MainWindow.lastTimeUsedXMLFileFullPath) Then
-                Try
+            ' Cancelling the dialog counts as failure, and the caller then reports that the temporary
+            ' save failed.
+            If sfd.ShowDialog() = DialogResult.Cancel Then
+                Return False
+            Else
+                ' Both branches write to the chosen path; only this branch catches IOException.
+                If System.IO.File.Exists(MainWindow.lastTimeUsedXMLFileFullPath) Then
+                    Try
+                        Dim XmlProcObj As New XmlProc
+                        '保存処理実行
+                        If XmlProcObj.SaveXml(sfd.FileName) = False Then
+                            LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
+                            Return False
+                        Else
+                            'ファイルのパス（フォルダ部分と、選択したデータファイル名を設定）
+                            saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
+                            saveFileName = System.IO.Path.GetFileName(sfd.FileName)
+                        End If
+                    Catch ex As IOException
+                        MessageBox.Show("データのバックアップ時にエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        '例外が発生した時の処理
+                        LogProc.WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
+                        Return False
+                    End Try
+                Else
                     Dim XmlProcObj As New XmlProc
+                    Dim SaveFullPath As String = IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileName(sfd.FileName))
                     '保存処理実行
-                    If XmlProcObj.SaveXml(sfd.FileName) = False Then
+                    If XmlProcObj.SaveXml(SaveFullPath) = False Then
                         LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                         Return False
                     Else
@@ -1215,30 +1233,13 @@ Public Class SelfMedication
                         saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
                         saveFileName = System.IO.Path.GetFileName(sfd.FileName)
                     End If
-                Catch ex As IOException
-                    MessageBox.Show("データのバックアップ時にエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    '例外が発生した時の処理
-                    LogProc.WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
-                    Return False
-                End Try
-            Else
-                Dim XmlProcObj As New XmlProc
-                Dim SaveFullPath As String = IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileName(sfd.FileName))
-                '保存処理実行
-                If XmlProcObj.SaveXml(SaveFullPath) = False Then
-                    LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
-                    Return False
-                Else
-                    'ファイルのパス（フォルダ部分と、選択したデータファイル名を設定）
-                    saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
-                    saveFileName = System.IO.Path.GetFileName(sfd.FileName)
                 End If
-            End If
 
-            ' This message is shown only after the file has been written to the chosen path.
-            MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" & vbCrLf & sfd.FileName, "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Return True
-        End If
+                ' This message is shown only after the file has been written to the chosen path.
+                MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" & vbCrLf & sfd.FileName, "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Return True
+            End If
+        End Using
     End Function
 
     Private Sub TBTotalA_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles TBTotalA.MouseDown
