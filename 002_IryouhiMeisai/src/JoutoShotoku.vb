@@ -347,7 +347,7 @@ Public Class JoutoShotoku
     Private Sub TextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBHurigana.KeyPress, TBJigyosyaName.KeyPress, TBJigyosyaAddress.KeyPress, TBTel.KeyPress, TBShokugyo.KeyPress, TBZeirishiName.KeyPress, TBZeirisiTel.KeyPress
         ' MaxLength counts Shift_JIS bytes: typing is refused beyond it, Backspace always passes.
         Dim tb As TextBox = CType(sender, TextBox)
-        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(tb.Text) > tb.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
+        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(tb.Text) >= tb.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub

@@ -617,7 +617,7 @@ Public Class SelfMedication
     Private Sub TBJigyosyaName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBJigyosyaName.KeyPress
         ' Typing is refused once the byte count exceeds MaxLength. Text that reaches the limit is
         ' trimmed by TextChanged.
-        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBJigyosyaName.Text) > TBJigyosyaName.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
+        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBJigyosyaName.Text) >= TBJigyosyaName.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
@@ -887,7 +887,7 @@ Public Class SelfMedication
     End Sub
 
     Private Sub TBOther_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBOther.KeyPress
-        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBOther.Text) > TBOther.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
+        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBOther.Text) >= TBOther.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
@@ -943,7 +943,7 @@ Public Class SelfMedication
     End Sub
 
     Private Sub TBHakkosya_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBHakkosya.KeyPress
-        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBHakkosya.Text) > TBHakkosya.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
+        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBHakkosya.Text) >= TBHakkosya.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
