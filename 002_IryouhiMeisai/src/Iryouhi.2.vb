@@ -47,21 +47,21 @@ Partial Public Class Iryouhi
                         ' + 2 + 1 = 7 and the tail is "_医療費明細_20240101120000". The stored name has
                         ' no extension, so ".xml" is added back.
                         newFileName = MainWindow.iryouhiDTO.Year & "_" & Me.TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                        Try
+                            Dim newName As String = Path.Combine(newFilePath, newFileName)
+                            ' The rename comes before any write. If it fails, the handler leaves with
+                            ' the data still under the old name and the settings file untouched.
+                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
+                            renamed = True
+                        Catch ex As Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                     "ＢＲＡ医療費等明細ツール",
+                                     MessageBoxButtons.OK,
+                                     MessageBoxIcon.Error)
+                            WriteLog("システムエラーが発生しました。", ex)
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        Dim newName As String = Path.Combine(newFilePath, newFileName)
-                        ' The rename comes before any write. If it fails, the handler leaves with
-                        ' the data still under the old name and the settings file untouched.
-                        File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
-                        renamed = True
-                    Catch ex As Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                 "ＢＲＡ医療費等明細ツール",
-                                 MessageBoxButtons.OK,
-                                 MessageBoxIcon.Error)
-                        WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     'メニューに表示されているアクティブなデータファイルが有る場合は、そのデータファイルを編集
                     newFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
@@ -260,20 +260,20 @@ Partial Public Class Iryouhi
                             ' Same tail-keeping offset as the save button: year length plus old
                             ' business name length plus one underscore.
                             newFileName = MainWindow.iryouhiDTO.Year & "_" & Me.TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                            Try
+                                Dim newName As String = Path.Combine(newFilePath, newFileName)
+                                ' If this rename fails, the handler exits before saving, so the form
+                                ' stays open and nothing is written.
+                                File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
+                            Catch ex As Exception
+                                MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                         "ＢＲＡ医療費等明細ツール",
+                                         MessageBoxButtons.OK,
+                                         MessageBoxIcon.Error)
+                                WriteLog("システムエラーが発生しました。", ex)
+                                Exit Sub
+                            End Try
                         End If
-                        Try
-                            Dim newName As String = Path.Combine(newFilePath, newFileName)
-                            ' If this rename fails, the handler exits before saving, so the form
-                            ' stays open and nothing is written.
-                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
-                        Catch ex As Exception
-                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                     "ＢＲＡ医療費等明細ツール",
-                                     MessageBoxButtons.OK,
-                                     MessageBoxIcon.Error)
-                            WriteLog("システムエラーが発生しました。", ex)
-                            Exit Sub
-                        End Try
                     Else
                         'メニューに表示されているアクティブなデータファイルが有る場合は、そのデータファイルを編集
                         newFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"

@@ -44,21 +44,21 @@ Partial Public Class Iryouhi
                             ' below). The tail after the stored year, owner name and one separator
                             ' is reused, so only the owner part of the old name changes.
                             strSaveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
-                        End If
 
-                        'ファイル名を変更する
-                        Try
-                            Dim fpath As String = System.IO.Path.Combine(strSaveDirPath, strSaveFileName)
-                            ' The existing file is renamed before saving, so the save below writes
-                            ' over it under the new name and no copy stays under the old owner
-                            ' name. File.Move throws if the target already exists; on any failure
-                            ' the method exits with nothing saved.
-                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, fpath)
-                        Catch ex As Exception
-                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            LogProc.WriteLog("システムエラーが発生しました。", ex)
-                            Exit Sub
-                        End Try
+                            'ファイル名を変更する
+                            Try
+                                Dim fpath As String = System.IO.Path.Combine(strSaveDirPath, strSaveFileName)
+                                ' The existing file is renamed before saving, so the save below writes
+                                ' over it under the new name and no copy stays under the old owner
+                                ' name. File.Move throws if the target already exists; on any failure
+                                ' the method exits with nothing saved.
+                                File.Move(MainWindow.lastTimeUsedXMLFileFullPath, fpath)
+                            Catch ex As Exception
+                                MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                LogProc.WriteLog("システムエラーが発生しました。", ex)
+                                Exit Sub
+                            End Try
+                        End If
                     Else
                         strSaveFileName = MainWindow.lastTimeUsedXMLFileName + ".xml"
                     End If

@@ -97,15 +97,15 @@ Public Class JoutoShotoku
             Else
                 ' The old year and user name are replaced at the front of the last file name.
                 saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                Try
+                    '変更前のファイルを名前を変更して移動
+                    File.Move(MainWindow.lastTimeUsedXMLFileFullPath, Path.Combine(saveDirPath, saveFileName))
+                Catch ex As Exception
+                    MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    LogProc.WriteLog("システムエラーが発生しました。", ex)
+                    Return False
+                End Try
             End If
-            Try
-                '変更前のファイルを名前を変更して移動
-                File.Move(MainWindow.lastTimeUsedXMLFileFullPath, Path.Combine(saveDirPath, saveFileName))
-            Catch ex As Exception
-                MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                LogProc.WriteLog("システムエラーが発生しました。", ex)
-                Return False
-            End Try
         Else
             ' With the same year and user, the save overwrites the last-used file.
             saveFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"

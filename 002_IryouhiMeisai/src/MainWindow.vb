@@ -915,23 +915,23 @@ Public Class MainWindow
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + iryouhiChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(iryouhiChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        ' The existing file is renamed before saving, so the owner change does not
+                        ' leave a file under the old name. File.Move throws when the target already
+                        ' exists or the source is missing.
+                        Try
+                            '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
+                            Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
+                            System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                        Catch ex As System.Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                        "ＢＲＡ医療費等明細ツール",
+                                        MessageBoxButtons.OK,
+                                        MessageBoxIcon.Error)
+                            WriteLog("システムエラーが発生しました。", ex)
+                            e.Cancel = True
+                            Exit Sub
+                        End Try
                     End If
-                    ' The existing file is renamed before saving, so the owner change does not
-                    ' leave a file under the old name. File.Move throws when the target already
-                    ' exists or the source is missing.
-                    Try
-                        '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
-                        Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
-                        System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
-                    Catch ex As System.Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                    "ＢＲＡ医療費等明細ツール",
-                                    MessageBoxButtons.OK,
-                                    MessageBoxIcon.Error)
-                        WriteLog("システムエラーが発生しました。", ex)
-                        e.Cancel = True
-                        Exit Sub
-                    End Try
                 Else
                     '会計年度、事業主に変更がなければ最終更新日のファイル名で保存する
                     saveFileName = Me.lastTimeUsedXMLFileName + ".xml"
@@ -1164,19 +1164,20 @@ Public Class MainWindow
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + selfMedicChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(selfMedicChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        Try
+                            '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
+                            Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
+                            System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                        Catch ex As System.Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                        "ＢＲＡ医療費等明細ツール",
+                                        MessageBoxButtons.OK,
+                                        MessageBoxIcon.Error)
+                            WriteLog("システムエラーが発生しました。", ex)
+                            e.Cancel = True
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
-                        Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
-                        System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
-                    Catch ex As System.Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                    "ＢＲＡ医療費等明細ツール",
-                                    MessageBoxButtons.OK,
-                                    MessageBoxIcon.Error)
-                        WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     '会計年度、事業主に変更がなければ最終更新日のファイル名で保存する
                     saveFileName = Me.lastTimeUsedXMLFileName + ".xml"
@@ -1404,19 +1405,20 @@ Public Class MainWindow
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + joutoShotokuChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(joutoShotokuChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        Try
+                            '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
+                            Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
+                            System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                        Catch ex As System.Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                        "ＢＲＡ医療費等明細ツール",
+                                        MessageBoxButtons.OK,
+                                        MessageBoxIcon.Error)
+                            WriteLog("システムエラーが発生しました。", ex)
+                            e.Cancel = True
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
-                        Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
-                        System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
-                    Catch ex As System.Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                    "ＢＲＡ医療費等明細ツール",
-                                    MessageBoxButtons.OK,
-                                    MessageBoxIcon.Error)
-                        WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     '会計年度、事業主に変更がなければ最終更新日のファイル名で保存する
                     saveFileName = Me.lastTimeUsedXMLFileName + ".xml"

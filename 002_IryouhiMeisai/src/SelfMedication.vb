@@ -193,18 +193,18 @@ Public Class SelfMedication
                         saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & "_医療費明細_" & Now.ToString("yyyyMMddHHmmss") & ".xml"
                     Else
                         saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                        Try
+                            'パス名を結合する
+                            Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
+                            '変更前のファイルを名前を変更して移動
+                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
+                        Catch ex As Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            '例外が発生した時の処理
+                            LogProc.WriteLog("システムエラーが発生しました。", ex)
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        'パス名を結合する
-                        Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
-                        '変更前のファイルを名前を変更して移動
-                        File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
-                    Catch ex As Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        '例外が発生した時の処理
-                        LogProc.WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     saveFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
                 End If
@@ -304,18 +304,18 @@ Public Class SelfMedication
                         saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & "_医療費明細_" & Now.ToString("yyyyMMddHHmmss") & ".xml"
                     Else
                         saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                        Try
+                            'パス名を結合する
+                            Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
+                            '変更前のファイルを名前を変更して移動
+                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
+                        Catch ex As Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            '例外が発生した時の処理
+                            LogProc.WriteLog("システムエラーが発生しました。", ex)
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        'パス名を結合する
-                        Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
-                        '変更前のファイルを名前を変更して移動
-                        File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
-                    Catch ex As Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        '例外が発生した時の処理
-                        LogProc.WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     saveFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
                 End If
