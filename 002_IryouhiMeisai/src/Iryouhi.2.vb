@@ -204,6 +204,7 @@ Partial Public Class Iryouhi
         Dim newFilePath As String
         Dim newFileName As String
         Dim newFileFullPath As String
+        Dim renamed As Boolean = False
         Dim xmlCls As XmlProc
         Dim primaryJgysName As String = ""
 
@@ -265,6 +266,7 @@ Partial Public Class Iryouhi
                                 ' If this rename fails, the handler exits before saving, so the form
                                 ' stays open and nothing is written.
                                 File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
+                                renamed = True
                             Catch ex As Exception
                                 MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
                                          "ＢＲＡ医療費等明細ツール",
@@ -296,6 +298,14 @@ Partial Public Class Iryouhi
 
                     '元ファイルと同ディレクトリに日時フォルダを作成して保存
                     If SaveError(newFilePath, newFileName) = False Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                File.Move(newFileFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         'データファイル保存失敗を通知しない場合は、設定ファイル、メニューデータ検索。
                         If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" &
                              vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？",

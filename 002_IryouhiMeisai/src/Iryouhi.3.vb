@@ -23,6 +23,7 @@ Partial Public Class Iryouhi
                     strSaveDirPath = strSaveDirPath & Path.DirectorySeparatorChar
                 End If
                 Dim strSaveFullPath As String
+                Dim renamed As Boolean = False
 
                 ' 会計年に変更がある場合は、新規データとし、新しいＸＭＬファイルとして保存する
                 Dim strSaveFileName As String
@@ -53,6 +54,7 @@ Partial Public Class Iryouhi
                                 ' name. File.Move throws if the target already exists; on any failure
                                 ' the method exits with nothing saved.
                                 File.Move(MainWindow.lastTimeUsedXMLFileFullPath, fpath)
+                                renamed = True
                             Catch ex As Exception
                                 MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 LogProc.WriteLog("システムエラーが発生しました。", ex)
@@ -76,6 +78,14 @@ Partial Public Class Iryouhi
 
                     '保存エラー時にセーブ先名前入力ポップアップ処理を行う
                     If SaveError(strSaveDirPath, strSaveFileName) = False Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                File.Move(strSaveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                LogProc.WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         ' When SaveError returns False, printing is still offered, but the
                         ' configuration update below is skipped.
                         If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf & "印刷処理を実行してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then

@@ -63,6 +63,7 @@ Public Class JoutoShotoku
     ''' </summary>
     Private Function SaveProc(ByVal kind As Integer) As Boolean
         Dim saveFullPath As String = ""
+        Dim renamed As Boolean = False
         Dim saveDirPath As String = ""
         Dim saveFileName As String = ""
         Dim errMsg As String = ""
@@ -100,6 +101,7 @@ Public Class JoutoShotoku
                 Try
                     '変更前のファイルを名前を変更して移動
                     File.Move(MainWindow.lastTimeUsedXMLFileFullPath, Path.Combine(saveDirPath, saveFileName))
+                    renamed = True
                 Catch ex As Exception
                     MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     LogProc.WriteLog("システムエラーが発生しました。", ex)
@@ -120,6 +122,14 @@ Public Class JoutoShotoku
             LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
             ' On success SaveError replaces both ByRef arguments with the folder and name chosen.
             If MainWindow.SaveError(saveDirPath, saveFileName) = False Then
+                '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                If renamed Then
+                    Try
+                        File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                    Catch ex As Exception
+                        LogProc.WriteLog("システムエラーが発生しました。", ex)
+                    End Try
+                End If
                 If kind = 1 Then
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
                         MainWindow.MenuShow(2, "Cancel")

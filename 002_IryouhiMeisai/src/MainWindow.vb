@@ -890,6 +890,7 @@ Public Class MainWindow
 
                 '会計年度、事業主が変更されていた場合、処理を分ける
                 Dim saveFileName As String
+                Dim renamed As Boolean = False
                 ' The year text is compared as a number with the DTO's year. Any difference gives
                 ' a new file name of the form <year>_<owner>_医療費明細_<yyyyMMddHHmmss>.xml, e.g. year
                 ' 2023 and owner A give 2023_A_医療費明細_ followed by 14 timestamp digits. YearChgFlg
@@ -922,6 +923,7 @@ Public Class MainWindow
                             '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
                             Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
                             System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                            renamed = True
                         Catch ex As System.Exception
                             MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
                                         "ＢＲＡ医療費等明細ツール",
@@ -960,6 +962,14 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -1146,6 +1156,7 @@ Public Class MainWindow
 
                 '会計年度、事業主が変更されていた場合、処理を分ける
                 Dim saveFileName As String
+                Dim renamed As Boolean = False
                 ' The same naming rules as the medical-expense branch, and the same "医療費明細"
                 ' pattern, because all screens save into one file.
                 If CType(selfMedicChild.TBYear.Text, Double) <> iryouhiDTO.Year Then
@@ -1168,6 +1179,7 @@ Public Class MainWindow
                             '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
                             Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
                             System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                            renamed = True
                         Catch ex As System.Exception
                             MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
                                         "ＢＲＡ医療費等明細ツール",
@@ -1202,6 +1214,14 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -1387,6 +1407,7 @@ Public Class MainWindow
 
                 '会計年度、事業主が変更されていた場合、処理を分ける
                 Dim saveFileName As String
+                Dim renamed As Boolean = False
                 If CType(joutoShotokuChild.TBYear.Text, Double) <> iryouhiDTO.Year Then
                     If iryouhiDTO.Year <> Nothing Then
                         ' This notice does not mention cleared amounts. YearChgFlg clears inputs
@@ -1409,6 +1430,7 @@ Public Class MainWindow
                             '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
                             Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
                             System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                            renamed = True
                         Catch ex As System.Exception
                             MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
                                         "ＢＲＡ医療費等明細ツール",
@@ -1442,6 +1464,14 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",

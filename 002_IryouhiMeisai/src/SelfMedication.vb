@@ -18,6 +18,7 @@ Public Class SelfMedication
     Private Declare Function HideCaret Lib "user32.dll" (ByVal hwnd As IntPtr) As Boolean
     Private Sub BtnSelfMedicToSave_Click(sender As Object, e As EventArgs) Handles BtnSelfMedicToSave.Click
         Dim saveFullPath As String = ""
+        Dim renamed As Boolean = False
         Dim saveDirPath As String = ""
         Dim saveFileName As String = ""
         Dim errMsg As String = ""
@@ -65,6 +66,7 @@ Public Class SelfMedication
                         Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
                         '変更前のファイルを名前を変更して移動
                         File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
+                        renamed = True
                     Catch ex As Exception
                         MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         '例外が発生した時の処理
@@ -89,6 +91,14 @@ Public Class SelfMedication
             ' with the folder and name the user picked, so the config and last-used info below
             ' point at that file.
             If SaveError(saveDirPath, saveFileName) = False Then
+                '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                If renamed Then
+                    Try
+                        File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                    Catch ex As Exception
+                        LogProc.WriteLog("システムエラーが発生しました。", ex)
+                    End Try
+                End If
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "一時保存に失敗しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "一時保存に失敗しました。", Nothing)
                 Exit Sub
@@ -164,6 +174,7 @@ Public Class SelfMedication
         ' through and keeps the screen open.
         If messageBoxResult = vbYes Then
             Dim saveFullPath As String = ""
+            Dim renamed As Boolean = False
             Dim saveDirPath As String = ""
             Dim saveFileName As String = ""
 
@@ -198,6 +209,7 @@ Public Class SelfMedication
                             Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
                             '変更前のファイルを名前を変更して移動
                             File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
+                            renamed = True
                         Catch ex As Exception
                             MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             '例外が発生した時の処理
@@ -218,6 +230,14 @@ Public Class SelfMedication
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                 If SaveError(saveDirPath, saveFileName) = False Then
+                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                    If renamed Then
+                        Try
+                            File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                        Catch ex As Exception
+                            LogProc.WriteLog("システムエラーが発生しました。", ex)
+                        End Try
+                    End If
                     ' When both saves fail, the user may leave for the menu and discard the input,
                     ' or stay on the screen.
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
@@ -275,6 +295,7 @@ Public Class SelfMedication
 
     Private Sub BtnSelfMedicToPrint_Click(sender As Object, e As EventArgs) Handles BtnSelfMedicToPrint.Click
         Dim saveFullPath As String = ""
+        Dim renamed As Boolean = False
         Dim saveDirPath As String = ""
         Dim saveFileName As String = ""
         Dim errMsg As String = ""
@@ -309,6 +330,7 @@ Public Class SelfMedication
                             Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
                             '変更前のファイルを名前を変更して移動
                             File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
+                            renamed = True
                         Catch ex As Exception
                             MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             '例外が発生した時の処理
@@ -329,6 +351,14 @@ Public Class SelfMedication
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                 If SaveError(saveDirPath, saveFileName) = False Then
+                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                    If renamed Then
+                        Try
+                            File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                        Catch ex As Exception
+                            LogProc.WriteLog("システムエラーが発生しました。", ex)
+                        End Try
+                    End If
                     ' When both the normal save and the fallback save fail, printing of this
                     ' statement may still go ahead.
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "印刷処理を実行してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
