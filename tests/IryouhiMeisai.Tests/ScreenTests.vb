@@ -144,6 +144,20 @@ Public Class ScreenTests
         f.Close()
     End Sub
 
+    ''' <summary>An owner box already at its Shift_JIS byte limit refuses another key, so no
+    ''' character is cut from the end of the name.</summary>
+    <Fact>
+    Public Sub AFullOwnerBoxRefusesAnotherKeyOnBothScreens()
+        For Each f As Form In {OpenIryouhi(), OpenSelfMedication()}
+            Dim box = Find(Of TextBox)(f, "TBJigyosyaName")
+            box.Text = New String("山"c, box.MaxLength \ 2)
+            Dim key As New KeyPressEventArgs("川"c)
+            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {key})
+            Assert.True(key.Handled)
+            f.Close()
+        Next
+    End Sub
+
     <Fact>
     Public Sub CharacterCheckRefusesWhatBlueReturnACannotHold()
         For Each ok In {"山田花子", "さくら薬局", "ドラッグストア東", "ＡＢＣ１２３", "①", "", Nothing}

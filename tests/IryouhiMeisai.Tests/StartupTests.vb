@@ -148,6 +148,14 @@ Public Class StartupTests
         init = New InitProc
         Assert.True(CBool(init.ExecProc()))
         Assert.Equal(BrokenMsg, init.ErrMsg)
+
+        ' A file the program wrote for a record with no year yet is not broken.
+        Dim noYear As String = Path.Combine(Data, "noyear.xml")
+        Mw().iryouhiDTO = New IryouhiDTO
+        Mw().iryouhiChild = New Iryouhi
+        Assert.True(New XmlProc().SaveXml(noYear))
+        Assert.Equal(0, init.XmlFileRead(noYear))
+        Assert.Equal(0, Mw().iryouhiDTO.Year)
     End Sub
 
 End Class
