@@ -66,10 +66,10 @@ Public Class PrintProc
                 ' Page 1 holds 16 detail rows and each later page holds 25. For example, 42 rows
                 ' give Ceiling((42-16)/25) = Ceiling(1.04) = 2 more pages, so 3 pages in all.
                 ' Sixteen rows or fewer, including none, stay on one page.
-                If MainWindow.iryouhiDTO.MedicDetails.Count > 16 Then
+                If MainWindow.iryouhiDTO.MedicDetails.Count > IMConst.IRYOHI_1PAGE_ROW_NUM Then
                     ' The "/" operator yields a Double, so Ceiling rounds a part page up. The
                     ' result is a whole number and converts to Integer exactly.
-                    PageNumAll = Math.Ceiling((MainWindow.iryouhiDTO.MedicDetails.Count - 16) / 25) + 1
+                    PageNumAll = Math.Ceiling((MainWindow.iryouhiDTO.MedicDetails.Count - IMConst.IRYOHI_1PAGE_ROW_NUM) / IMConst.IRYOHI_2PAGE_ROW_NUM) + 1
                 End If
                 ' Page 1 and the later pages use different layouts and models, so the first pass
                 ' of the loop is handled on its own.
@@ -79,7 +79,7 @@ Public Class PrintProc
                         Dim RowTo As Integer
                         ' Passing 16 for both sizes makes the start index 0 on page 1: 16 +
                         ' 16*(1-2) = 0.
-                        DetailesForFromTo(PageNum, MainWindow.iryouhiDTO.MedicDetails.Count, 16, 16, RowFrom, RowTo)
+                        DetailesForFromTo(PageNum, MainWindow.iryouhiDTO.MedicDetails.Count, IMConst.IRYOHI_1PAGE_ROW_NUM, IMConst.IRYOHI_1PAGE_ROW_NUM, RowFrom, RowTo)
                         Dim printModelMed = CreateMedicPage1Model(PageNum, PageNumAll, RowFrom, RowTo)
                         Dim medicPage = New MedicalDetailsPageDesign(printModelMed, pageSetting)
                         pages.Add(medicPage)
@@ -89,7 +89,7 @@ Public Class PrintProc
                         ' From page 2 on, the first 16 rows are skipped and each page takes the
                         ' next 25. Page 2 covers indexes 16..40 and page 3 covers 41..65, with the
                         ' last page cut short at Count-1.
-                        DetailesForFromTo(PageNum, MainWindow.iryouhiDTO.MedicDetails.Count, 16, 25, RowFrom, RowTo)
+                        DetailesForFromTo(PageNum, MainWindow.iryouhiDTO.MedicDetails.Count, IMConst.IRYOHI_1PAGE_ROW_NUM, IMConst.IRYOHI_2PAGE_ROW_NUM, RowFrom, RowTo)
                         Dim printModelMed = CreateMedicPage2Model(PageNum, PageNumAll, RowFrom, RowTo)
                         Dim medicPage = New MedicalDetailsAdditionalPageDesign(printModelMed, pageSetting)
                         pages.Add(medicPage)
@@ -107,15 +107,15 @@ Public Class PrintProc
                 titleString = "セルフメディケーション税制の明細書"
                 ' This follows the medical pattern, but page 1 holds 18 rows. For example, 44 rows
                 ' give Ceiling(26/25) + 1 = 3 pages.
-                If MainWindow.iryouhiDTO.SelfMedicDetails.Count > 18 Then
-                    PageNumAll = Math.Ceiling((MainWindow.iryouhiDTO.SelfMedicDetails.Count - 18) / 25) + 1
+                If MainWindow.iryouhiDTO.SelfMedicDetails.Count > IMConst.SELF_1PAGE_ROW_NUM Then
+                    PageNumAll = Math.Ceiling((MainWindow.iryouhiDTO.SelfMedicDetails.Count - IMConst.SELF_1PAGE_ROW_NUM) / IMConst.SELF_2PAGE_ROW_NUM) + 1
                 End If
                 For PageNum = 1 To PageNumAll
                     If PageNum = 1 Then
                         Dim RowFrom As Integer
                         Dim RowTo As Integer
                         ' Passing 18 for both sizes makes the start index 0 on page 1.
-                        DetailesForFromTo(PageNum, MainWindow.iryouhiDTO.SelfMedicDetails.Count, 18, 18, RowFrom, RowTo)
+                        DetailesForFromTo(PageNum, MainWindow.iryouhiDTO.SelfMedicDetails.Count, IMConst.SELF_1PAGE_ROW_NUM, IMConst.SELF_1PAGE_ROW_NUM, RowFrom, RowTo)
                         Dim printModelSelf = CreatePage1Model(PageNum, PageNumAll, RowFrom, RowTo)
                         Dim selfPage = New SelfMedicationPageDesign(printModelSelf, pageSetting)
                         pages.Add(selfPage)
@@ -124,7 +124,7 @@ Public Class PrintProc
                         Dim RowTo As Integer
                         ' Later pages start at index 18 and take 25 rows each: 18..42, then
                         ' 43..67, and so on.
-                        DetailesForFromTo(PageNum, MainWindow.iryouhiDTO.SelfMedicDetails.Count, 18, 25, RowFrom, RowTo)
+                        DetailesForFromTo(PageNum, MainWindow.iryouhiDTO.SelfMedicDetails.Count, IMConst.SELF_1PAGE_ROW_NUM, IMConst.SELF_2PAGE_ROW_NUM, RowFrom, RowTo)
                         Dim printModelSelf = CreatePage2Model(PageNum, PageNumAll, RowFrom, RowTo)
                         Dim selfPage = New SelfMedicationAdditionalPageDesign(printModelSelf, pageSetting)
                         pages.Add(selfPage)
@@ -255,12 +255,12 @@ Public Class PrintProc
         Dim printModel = New SelfMedicationPrintModel(Function() New PrintSheets.SelfMedicationLayout())
 
         '年号
-        If MainWindow.iryouhiDTO.Year < 2019 Then
+        If MainWindow.iryouhiDTO.Year < IMConst.END_HEISEI_YEAR Then
             ' The era name switches by calendar year alone at 2019, the same boundary YearToYY
             ' uses. Change both together, or the era name and the year number will disagree. Every
             ' year falls into one branch, so Year_Gengou is always set.
             printModel.Year_Gengou = "平成"
-        ElseIf MainWindow.iryouhiDTO.Year >= 2019 Then
+        ElseIf MainWindow.iryouhiDTO.Year >= IMConst.END_HEISEI_YEAR Then
             printModel.Year_Gengou = "令和"
         End If
         '年
@@ -307,7 +307,7 @@ Public Class PrintProc
         Next
 
         'ブランクの行を挿入
-        Dim BlankFrom As Integer = 18 * PageNum - 1
+        Dim BlankFrom As Integer = IMConst.SELF_1PAGE_ROW_NUM * PageNum - 1
         Dim BlankTo As Integer = RowTo + 1
         ' This fills the page to exactly 18 rows, so the unused lines of the layout print empty.
         ' The loop runs from 17 down to RowTo+1 and adds 17-RowTo blank rows. For example, RowTo 9
@@ -357,9 +357,9 @@ Public Class PrintProc
         Dim subtotal1 As Long = 0
         Dim subtotal2 As Long = 0
         '年号
-        If MainWindow.iryouhiDTO.Year < 2019 Then
+        If MainWindow.iryouhiDTO.Year < IMConst.END_HEISEI_YEAR Then
             printModel.Year_Gengou = "平成"
-        ElseIf MainWindow.iryouhiDTO.Year >= 2019 Then
+        ElseIf MainWindow.iryouhiDTO.Year >= IMConst.END_HEISEI_YEAR Then
             printModel.Year_Gengou = "令和"
         End If
         '年
@@ -401,7 +401,7 @@ Public Class PrintProc
         Next
 
         'ブランクの行を挿入
-        Dim BlankFrom As Integer = 18 + 25 * (PageNum - 1) - 1
+        Dim BlankFrom As Integer = IMConst.SELF_1PAGE_ROW_NUM + IMConst.SELF_2PAGE_ROW_NUM * (PageNum - 1) - 1
         Dim BlankTo As Integer = RowTo + 1
         For ii = BlankFrom To BlankTo Step -1
             Dim printModelRow = New SelfMedicationAdditionalPrintModel.Row
@@ -452,9 +452,9 @@ Public Class PrintProc
         Dim printModel = New MedicalDetailsPrintModel(Function() New PrintSheets.MedicalDetailsLayout())
 
         '年号
-        If MainWindow.iryouhiDTO.Year < 2019 Then
+        If MainWindow.iryouhiDTO.Year < IMConst.END_HEISEI_YEAR Then
             printModel.Year_Gengou = "平成"
-        ElseIf MainWindow.iryouhiDTO.Year >= 2019 Then
+        ElseIf MainWindow.iryouhiDTO.Year >= IMConst.END_HEISEI_YEAR Then
             printModel.Year_Gengou = "令和"
         End If
         '年
@@ -503,7 +503,7 @@ Public Class PrintProc
         Next
 
         'ブランクの行を挿入
-        Dim BlankFrom As Integer = 16 * PageNum - 1
+        Dim BlankFrom As Integer = IMConst.IRYOHI_1PAGE_ROW_NUM * PageNum - 1
         Dim BlankTo As Integer = RowTo + 1
         ' This fills the page to exactly 16 rows. The loop runs from 15 down to RowTo+1, so 3 data
         ' rows (RowTo 2) get 13 blank rows. All category boxes on the blank rows stay unticked.
@@ -562,9 +562,9 @@ Public Class PrintProc
         Dim subtotal1 As Long = 0
         Dim subtotal2 As Long = 0
         '年号
-        If MainWindow.iryouhiDTO.Year < 2019 Then
+        If MainWindow.iryouhiDTO.Year < IMConst.END_HEISEI_YEAR Then
             printModel.Year_Gengou = "平成"
-        ElseIf MainWindow.iryouhiDTO.Year >= 2019 Then
+        ElseIf MainWindow.iryouhiDTO.Year >= IMConst.END_HEISEI_YEAR Then
             printModel.Year_Gengou = "令和"
         End If
         '年
@@ -610,7 +610,7 @@ Public Class PrintProc
         Next
 
         'ブランクの行を挿入
-        Dim BlankFrom As Integer = 16 + 25 * (PageNum - 1) - 1
+        Dim BlankFrom As Integer = IMConst.IRYOHI_1PAGE_ROW_NUM + IMConst.IRYOHI_2PAGE_ROW_NUM * (PageNum - 1) - 1
         Dim BlankTo As Integer = RowTo + 1
         For ii = BlankFrom To BlankTo Step -1
             Dim printModelRow = New MedicalDetailsAdditionalPrintModel.Row
@@ -1166,7 +1166,7 @@ Public Class PrintProc
     ''' </summary>
     Private Function YearToYY(ByVal year As Int32) As String
         Dim ret As String
-        If year < 2019 Then
+        If year < IMConst.END_HEISEI_YEAR Then
             ret = (year - 1988).ToString
         Else
             ret = (year - 2018).ToString
