@@ -92,20 +92,20 @@ Public Class MainWindow
         Me.TopMost = True
 
         'データファイル存在チェック、データ展開
-        Dim InitPorcetter As New InitProc
+        Dim InitProcessor As New InitProc
         ' InitProc.ExecProc() returning False is fatal. The message is shown while this window is still
         ' topmost, so it is not hidden behind other windows, and then the application exits.
-        If Not InitPorcetter.ExecProc() Then
-            MessageBox.Show(Me, InitPorcetter.ErrMsg,
+        If Not InitProcessor.ExecProc() Then
+            MessageBox.Show(Me, InitProcessor.ErrMsg,
                             "ＢＲＡ医療費等明細ツール",
                             MessageBoxButtons.OK,
                             MessageBoxIcon.Error)
             ' Except is Nothing when the check failed without an exception; only then is the
             ' message text itself logged.
-            If InitPorcetter.Except Is Nothing Then
-                WriteLog(InitPorcetter.ErrMsg, Nothing)
+            If InitProcessor.Except Is Nothing Then
+                WriteLog(InitProcessor.ErrMsg, Nothing)
             Else
-                WriteLog("システムエラーが発生しました。", InitPorcetter.Except)
+                WriteLog("システムエラーが発生しました。", InitProcessor.Except)
             End If
             ' Set before Application.Exit because FormClosing still sees PrintScreen 0 and would
             ' otherwise ask for confirmation.
@@ -115,8 +115,8 @@ Public Class MainWindow
             ' A non-empty ErrMsg together with success is only a warning, and work continues on an
             ' empty DTO. The four "NotTag" amount strings are set the same way in TSMenuNew_Click
             ' and in the failed file select; keep all three places alike.
-            If Not "".Equals(InitPorcetter.ErrMsg) Then
-                MessageBox.Show(Me, InitPorcetter.ErrMsg,
+            If Not "".Equals(InitProcessor.ErrMsg) Then
+                MessageBox.Show(Me, InitProcessor.ErrMsg,
                     "ＢＲＡ医療費等明細ツール",
                     MessageBoxButtons.OK,
                     MessageBoxIcon.Exclamation)
@@ -133,7 +133,7 @@ Public Class MainWindow
         Me.TopMost = False
 
         '全データ展開
-        InitPorcetter.ExpandData()
+        InitProcessor.ExpandData()
 
         ' メニュー画面の表示
         menuChild.MdiParent = Me
@@ -158,10 +158,10 @@ Public Class MainWindow
         End If
 
         '全データ展開
-        Dim InitPorcetter As New InitProc
+        Dim InitProcessor As New InitProc
         ' Runs after UpdateDTO, so the DTO rather than the closing screen is the source of what is
         ' shown next.
-        InitPorcetter.ExpandData()
+        InitProcessor.ExpandData()
         ' With 0, FormClosing uses the plain quit prompt and saves nothing.
         PrintScreen = 0
 
@@ -219,10 +219,10 @@ Public Class MainWindow
         iryouhiChild.StartPosition = FormStartPosition.Manual
         iryouhiChild.Show()
         '全データ展開
-        Dim InitPorcetter As New InitProc
+        Dim InitProcessor As New InitProc
         ' ExpandData runs after Show so the new form's controls exist before the DTO is written
         ' into them. The focus choice below depends on TBYear having been filled.
-        InitPorcetter.ExpandData()
+        InitProcessor.ExpandData()
         '初期フォーカス
         If iryouhiChild.TBYear.Text = "" Then
             ' With no fiscal year yet, input starts at the year field.
@@ -254,8 +254,8 @@ Public Class MainWindow
         selfMedicChild.StartPosition = FormStartPosition.Manual
         selfMedicChild.Show()
         '全データ展開
-        Dim InitPorcetter As New InitProc
-        InitPorcetter.ExpandData()
+        Dim InitProcessor As New InitProc
+        InitProcessor.ExpandData()
         '初期フォーカス
         If selfMedicChild.TBYear.Text = "" Then
             selfMedicChild.TBYear.Focus()
@@ -285,8 +285,8 @@ Public Class MainWindow
         joutoShotokuChild.StartPosition = FormStartPosition.Manual
         joutoShotokuChild.Show()
         '全データ展開
-        Dim InitPorcetter As New InitProc
-        InitPorcetter.ExpandData()
+        Dim InitProcessor As New InitProc
+        InitProcessor.ExpandData()
         '初期フォーカス
         If joutoShotokuChild.TBYear.Text = "" Then
             joutoShotokuChild.TBYear.Focus()
@@ -402,7 +402,7 @@ Public Class MainWindow
 
             '選択したファイルパスをコピー先にコピーする
             'コピー先が存在しないディレクトリだった場合、エラーになるため中断
-            Dim initPorcetter As New InitProc
+            Dim initProcessor As New InitProc
             Dim xmlProcessor As New XmlProc
             ' The tool's folder under the profile, with a trailing separator so "DATA" and "CONF"
             ' can be appended directly.
@@ -424,7 +424,7 @@ Public Class MainWindow
             End If
 
             'データ選択の段階でエラーがある場合は中断
-            If initPorcetter.XmlFileRead(findDir.FileName) <> 0 Then
+            If initProcessor.XmlFileRead(findDir.FileName) <> 0 Then
                 ' A non-zero XmlFileRead result means the file could not be read. This is checked
                 ' before copying, so an unreadable file never lands in DATA.
                 MessageBox.Show("データファイルが破損しています。" + vbCrLf +
@@ -572,7 +572,7 @@ Public Class MainWindow
             End If
 
             '即時データ反映を行う為、コピーしたデータファイルを読み込み再展開する
-            If initPorcetter.XmlFileRead(copyToPath) <> 0 Then
+            If initProcessor.XmlFileRead(copyToPath) <> 0 Then
                 ' Reached when the file now at copyToPath cannot be read back into the DTO. On
                 ' success it is expanded below, so the screens show the restored data without a
                 ' restart.
@@ -587,7 +587,7 @@ Public Class MainWindow
                 Exit Sub
             End If
             'データ展開
-            initPorcetter.ExpandData()
+            initProcessor.ExpandData()
 
             '最終更新日データの更新を行う
             Dim dirPath2 As String = System.IO.Path.GetDirectoryName(copyToPath)
@@ -660,7 +660,7 @@ Public Class MainWindow
         If findFile.ShowDialog() <> DialogResult.Cancel Then    'キャンセル以外であればOK
 
             '取得した内容を展開
-            Dim initPorcetter As New InitProc
+            Dim initProcessor As New InitProc
             Dim xmlProcessor As New XmlProc
 
             Dim confUserPassWithoutFileName As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + Path.DirectorySeparatorChar + "BlueReturnA\IryouhiMeisai\"
@@ -669,14 +669,14 @@ Public Class MainWindow
 
             'バックアップと異なり、事前にデータの存在確認や復元を行わない
             'ファイル選択なので最終更新データ内の現在データのパスの更新処理を行う
-            If initPorcetter.XmlFileRead(findFile.FileName) <> 0 Then
+            If initProcessor.XmlFileRead(findFile.FileName) <> 0 Then
                 ' For an unreadable file, the data path in the configuration is cleared and work
                 ' restarts on an empty DTO. The SaveConfXml result is not checked on this path.
-                MessageBox.Show(initPorcetter.ErrMsg,
+                MessageBox.Show(initProcessor.ErrMsg,
                                 "ＢＲＡ医療費等明細ツール",
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Error)
-                WriteLog(initPorcetter.ErrMsg, Nothing)
+                WriteLog(initProcessor.ErrMsg, Nothing)
                 xmlProcessor.SaveConfXml(confUserPass, "")
                 iryouhiDTO = New IryouhiDTO
                 iryouhiDTO.MCNMedicAmountStr = "NotTag"
@@ -688,7 +688,7 @@ Public Class MainWindow
             End If
 
             'データ展開
-            initPorcetter.ExpandData()
+            initProcessor.ExpandData()
 
             'XMLファイル情報の最終更新日情報を更新する
             If File.Exists(confUserPass) Then
