@@ -123,7 +123,7 @@ Public Class CommonProc
     ''' <history></history>
     Public Shared Sub FileReadReplaceWrite(ByVal FileName As String)
         '置換前の文字
-        Dim beforeJoyoKanji As String = ""
+        Dim fileText As String = ""
         '文字コード
         Dim codeType As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift_jis")
 
@@ -132,11 +132,11 @@ Public Class CommonProc
         ' any error.
         Try
             'ファイル読み込み
-            beforeJoyoKanji = File.ReadAllText(FileName, codeType)
+            fileText = File.ReadAllText(FileName, codeType)
             '置換処理
-            beforeJoyoKanji = beforeJoyoKanji.Replace("&amp;apos;", "&apos;").Replace("&amp;quot;", "&quot;")
+            fileText = fileText.Replace("&amp;apos;", "&apos;").Replace("&amp;quot;", "&quot;")
             '書き込み
-            File.WriteAllText(FileName, beforeJoyoKanji, codeType)
+            File.WriteAllText(FileName, fileText, codeType)
 
         Catch ex As Exception
 
