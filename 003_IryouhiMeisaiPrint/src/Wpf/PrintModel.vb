@@ -6,7 +6,7 @@ Namespace Wpf
 
         Private _createSheetLayoutCallback As Func(Of Windows.Media.Visual)
 
-        Private _sheetLayoutStrage As Dictionary(Of Integer, Windows.Media.Visual)
+        Private _sheetLayoutStorage As Dictionary(Of Integer, Windows.Media.Visual)
 
 
         Private ReadOnly _marginalia As Marginalia
@@ -21,7 +21,7 @@ Namespace Wpf
         Public Sub New(createSheetLayoutCallback As Func(Of Windows.Media.Visual))
             _createSheetLayoutCallback = createSheetLayoutCallback
             _marginalia = New Marginalia()
-            _sheetLayoutStrage = New Dictionary(Of Integer, Windows.Media.Visual)
+            _sheetLayoutStorage = New Dictionary(Of Integer, Windows.Media.Visual)
         End Sub
 
         ''' <summary>
@@ -42,13 +42,13 @@ Namespace Wpf
                 Dim key As Integer = System.Threading.Thread.CurrentThread.ManagedThreadId
                 Dim visual As Windows.Media.Visual = Nothing
                 Dim found As Boolean
-                SyncLock _sheetLayoutStrage
-                    found = _sheetLayoutStrage.TryGetValue(key, visual)
+                SyncLock _sheetLayoutStorage
+                    found = _sheetLayoutStorage.TryGetValue(key, visual)
                 End SyncLock
                 If Not found Then
                     visual = _createSheetLayoutCallback.Invoke()
-                    SyncLock _sheetLayoutStrage
-                        _sheetLayoutStrage(key) = visual
+                    SyncLock _sheetLayoutStorage
+                        _sheetLayoutStorage(key) = visual
                     End SyncLock
                 End If
                 Return visual

@@ -44,9 +44,9 @@ Public Class PrintQueueDesign
     Private Function FindPrintQueue(server As Printing.PrintServer, printerName As String) As Printing.PrintQueue
         ' Local and Connections queues are searched together first, then each remaining queue type
         ' on its own; the first queue whose FullName matches wins.
-        Dim enum3dimension As New List(Of EnumeratedPrintQueueTypes())
-        enum3dimension.Add({EnumeratedPrintQueueTypes.Local, EnumeratedPrintQueueTypes.Connections})
-        enum3dimension.AddRange(
+        Dim queueTypeGroups As New List(Of EnumeratedPrintQueueTypes())
+        queueTypeGroups.Add({EnumeratedPrintQueueTypes.Local, EnumeratedPrintQueueTypes.Connections})
+        queueTypeGroups.AddRange(
             (
             From type As EnumeratedPrintQueueTypes
                 In [Enum].GetValues(GetType(EnumeratedPrintQueueTypes)).Cast(Of EnumeratedPrintQueueTypes)
@@ -55,7 +55,7 @@ Public Class PrintQueueDesign
             Select {type}
             )
             )
-        For Each types As EnumeratedPrintQueueTypes() In enum3dimension
+        For Each types As EnumeratedPrintQueueTypes() In queueTypeGroups
             For Each queue In server.GetPrintQueues(types)
                 If queue.FullName = printerName Then
                     Return queue
