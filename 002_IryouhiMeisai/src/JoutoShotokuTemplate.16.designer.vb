@@ -1,4 +1,0 @@
-Partial Public Class JoutoShotokuTemplate
-    Inherits GrapeCity.Win.MultiRow.Template
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class JoutoShotokuTemplate
-    Inherits GrapeCity.Win.MultiRow.Template
-
-End Class
