@@ -915,7 +915,7 @@ Public Class MainWindow
                     If "".Equals(Me.lastTimeUsedXMLFileName) Then
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + iryouhiChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
-                        saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(iryouhiChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        saveFileName = CStr(iryouhiDTO.Year) + "_" + iryouhiChild.TBJigyosyaName.Text + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
                         ' The existing file is renamed before saving, so the owner change does not
                         ' leave a file under the old name. File.Move throws when the target already
                         ' exists or the source is missing.
@@ -1174,7 +1174,7 @@ Public Class MainWindow
                     If "".Equals(Me.lastTimeUsedXMLFileName) Then
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + selfMedicChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
-                        saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(selfMedicChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        saveFileName = CStr(iryouhiDTO.Year) + "_" + selfMedicChild.TBJigyosyaName.Text + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
                         Try
                             '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
                             Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
@@ -1425,7 +1425,7 @@ Public Class MainWindow
                     If "".Equals(Me.lastTimeUsedXMLFileName) Then
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + joutoShotokuChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
-                        saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(joutoShotokuChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        saveFileName = CStr(iryouhiDTO.Year) + "_" + joutoShotokuChild.TBJigyosyaName.Text + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
                         Try
                             '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
                             Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
