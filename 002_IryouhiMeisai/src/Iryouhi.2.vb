@@ -17,6 +17,7 @@ Partial Public Class Iryouhi
             End If
             Dim newFileName As String
             Dim newFileFullPath As String
+            Dim renamed As Boolean = False
 
             '年度が変更されていたら、新規データファイルとして保存する
             If Me.TBYear.Text <> MainWindow.iryouhiDTO.Year Then
@@ -46,20 +47,21 @@ Partial Public Class Iryouhi
                         ' + 2 + 1 = 7 and the tail is "_医療費明細_20240101120000". The stored name has
                         ' no extension, so ".xml" is added back.
                         newFileName = MainWindow.iryouhiDTO.Year & "_" & Me.TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                        Try
+                            Dim newName As String = Path.Combine(newFilePath, newFileName)
+                            ' The rename comes before any write. If it fails, the handler leaves with
+                            ' the data still under the old name and the settings file untouched.
+                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
+                            renamed = True
+                        Catch ex As Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                     "ＢＲＡ医療費等明細ツール",
+                                     MessageBoxButtons.OK,
+                                     MessageBoxIcon.Error)
+                            WriteLog("システムエラーが発生しました。", ex)
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        Dim newName As String = Path.Combine(newFilePath, newFileName)
-                        ' The rename comes before any write. If it fails, the handler leaves with
-                        ' the data still under the old name and the settings file untouched.
-                        File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
-                    Catch ex As Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                 "ＢＲＡ医療費等明細ツール",
-                                 MessageBoxButtons.OK,
-                                 MessageBoxIcon.Error)
-                        WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     'メニューに表示されているアクティブなデータファイルが有る場合は、そのデータファイルを編集
                     newFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
@@ -91,6 +93,14 @@ Partial Public Class Iryouhi
                          MessageBoxIcon.Error)
                     WriteLog("データファイルの作成および保存処理でエラーが発生しました。" &
                          vbCrLf & "一時保存に失敗しました。", Nothing)
+                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                    If renamed Then
+                        Try
+                            File.Move(newFileFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                        Catch ex As Exception
+                            WriteLog("システムエラーが発生しました。", ex)
+                        End Try
+                    End If
                     Exit Sub
                 Else
                     ' The path is rebuilt from the folder and name after SaveError has succeeded,
@@ -194,6 +204,7 @@ Partial Public Class Iryouhi
         Dim newFilePath As String
         Dim newFileName As String
         Dim newFileFullPath As String
+        Dim renamed As Boolean = False
         Dim xmlCls As XmlProc
         Dim primaryJgysName As String = ""
 
@@ -250,20 +261,21 @@ Partial Public Class Iryouhi
                             ' Same tail-keeping offset as the save button: year length plus old
                             ' business name length plus one underscore.
                             newFileName = MainWindow.iryouhiDTO.Year & "_" & Me.TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                            Try
+                                Dim newName As String = Path.Combine(newFilePath, newFileName)
+                                ' If this rename fails, the handler exits before saving, so the form
+                                ' stays open and nothing is written.
+                                File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
+                                renamed = True
+                            Catch ex As Exception
+                                MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                         "ＢＲＡ医療費等明細ツール",
+                                         MessageBoxButtons.OK,
+                                         MessageBoxIcon.Error)
+                                WriteLog("システムエラーが発生しました。", ex)
+                                Exit Sub
+                            End Try
                         End If
-                        Try
-                            Dim newName As String = Path.Combine(newFilePath, newFileName)
-                            ' If this rename fails, the handler exits before saving, so the form
-                            ' stays open and nothing is written.
-                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, newName)
-                        Catch ex As Exception
-                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                     "ＢＲＡ医療費等明細ツール",
-                                     MessageBoxButtons.OK,
-                                     MessageBoxIcon.Error)
-                            WriteLog("システムエラーが発生しました。", ex)
-                            Exit Sub
-                        End Try
                     Else
                         'メニューに表示されているアクティブなデータファイルが有る場合は、そのデータファイルを編集
                         newFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
@@ -286,6 +298,14 @@ Partial Public Class Iryouhi
 
                     '元ファイルと同ディレクトリに日時フォルダを作成して保存
                     If SaveError(newFilePath, newFileName) = False Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                File.Move(newFileFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         'データファイル保存失敗を通知しない場合は、設定ファイル、メニューデータ検索。
                         If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" &
                              vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？",

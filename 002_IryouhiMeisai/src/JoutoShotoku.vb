@@ -63,6 +63,7 @@ Public Class JoutoShotoku
     ''' </summary>
     Private Function SaveProc(ByVal kind As Integer) As Boolean
         Dim saveFullPath As String = ""
+        Dim renamed As Boolean = False
         Dim saveDirPath As String = ""
         Dim saveFileName As String = ""
         Dim errMsg As String = ""
@@ -97,15 +98,16 @@ Public Class JoutoShotoku
             Else
                 ' The old year and user name are replaced at the front of the last file name.
                 saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                Try
+                    '変更前のファイルを名前を変更して移動
+                    File.Move(MainWindow.lastTimeUsedXMLFileFullPath, Path.Combine(saveDirPath, saveFileName))
+                    renamed = True
+                Catch ex As Exception
+                    MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    LogProc.WriteLog("システムエラーが発生しました。", ex)
+                    Return False
+                End Try
             End If
-            Try
-                '変更前のファイルを名前を変更して移動
-                File.Move(MainWindow.lastTimeUsedXMLFileFullPath, Path.Combine(saveDirPath, saveFileName))
-            Catch ex As Exception
-                MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                LogProc.WriteLog("システムエラーが発生しました。", ex)
-                Return False
-            End Try
         Else
             ' With the same year and user, the save overwrites the last-used file.
             saveFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
@@ -120,6 +122,14 @@ Public Class JoutoShotoku
             LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
             ' On success SaveError replaces both ByRef arguments with the folder and name chosen.
             If MainWindow.SaveError(saveDirPath, saveFileName) = False Then
+                '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                If renamed Then
+                    Try
+                        File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                    Catch ex As Exception
+                        LogProc.WriteLog("システムエラーが発生しました。", ex)
+                    End Try
+                End If
                 If kind = 1 Then
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
                         MainWindow.MenuShow(2, "Cancel")
@@ -347,7 +357,7 @@ Public Class JoutoShotoku
     Private Sub TextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBHurigana.KeyPress, TBJigyosyaName.KeyPress, TBJigyosyaAddress.KeyPress, TBTel.KeyPress, TBShokugyo.KeyPress, TBZeirishiName.KeyPress, TBZeirisiTel.KeyPress
         ' MaxLength counts Shift_JIS bytes: typing is refused beyond it, Backspace always passes.
         Dim tb As TextBox = CType(sender, TextBox)
-        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(tb.Text) > tb.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
+        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(tb.Text) >= tb.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub

@@ -92,20 +92,20 @@ Public Class MainWindow
         Me.TopMost = True
 
         'データファイル存在チェック、データ展開
-        Dim InitPorcetter As New InitProc
+        Dim InitProcessor As New InitProc
         ' InitProc.ExecProc() returning False is fatal. The message is shown while this window is still
         ' topmost, so it is not hidden behind other windows, and then the application exits.
-        If Not InitPorcetter.ExecProc() Then
-            MessageBox.Show(Me, InitPorcetter.ErrMsg,
+        If Not InitProcessor.ExecProc() Then
+            MessageBox.Show(Me, InitProcessor.ErrMsg,
                             "ＢＲＡ医療費等明細ツール",
                             MessageBoxButtons.OK,
                             MessageBoxIcon.Error)
             ' Except is Nothing when the check failed without an exception; only then is the
             ' message text itself logged.
-            If InitPorcetter.Except Is Nothing Then
-                WriteLog(InitPorcetter.ErrMsg, Nothing)
+            If InitProcessor.Except Is Nothing Then
+                WriteLog(InitProcessor.ErrMsg, Nothing)
             Else
-                WriteLog("システムエラーが発生しました。", InitPorcetter.Except)
+                WriteLog("システムエラーが発生しました。", InitProcessor.Except)
             End If
             ' Set before Application.Exit because FormClosing still sees PrintScreen 0 and would
             ' otherwise ask for confirmation.
@@ -115,8 +115,8 @@ Public Class MainWindow
             ' A non-empty ErrMsg together with success is only a warning, and work continues on an
             ' empty DTO. The four "NotTag" amount strings are set the same way in TSMenuNew_Click
             ' and in the failed file select; keep all three places alike.
-            If Not "".Equals(InitPorcetter.ErrMsg) Then
-                MessageBox.Show(Me, InitPorcetter.ErrMsg,
+            If Not "".Equals(InitProcessor.ErrMsg) Then
+                MessageBox.Show(Me, InitProcessor.ErrMsg,
                     "ＢＲＡ医療費等明細ツール",
                     MessageBoxButtons.OK,
                     MessageBoxIcon.Exclamation)
@@ -133,7 +133,7 @@ Public Class MainWindow
         Me.TopMost = False
 
         '全データ展開
-        InitPorcetter.ExpandData()
+        InitProcessor.ExpandData()
 
         ' メニュー画面の表示
         menuChild.MdiParent = Me
@@ -158,10 +158,10 @@ Public Class MainWindow
         End If
 
         '全データ展開
-        Dim InitPorcetter As New InitProc
+        Dim InitProcessor As New InitProc
         ' Runs after UpdateDTO, so the DTO rather than the closing screen is the source of what is
         ' shown next.
-        InitPorcetter.ExpandData()
+        InitProcessor.ExpandData()
         ' With 0, FormClosing uses the plain quit prompt and saves nothing.
         PrintScreen = 0
 
@@ -219,10 +219,10 @@ Public Class MainWindow
         iryouhiChild.StartPosition = FormStartPosition.Manual
         iryouhiChild.Show()
         '全データ展開
-        Dim InitPorcetter As New InitProc
+        Dim InitProcessor As New InitProc
         ' ExpandData runs after Show so the new form's controls exist before the DTO is written
         ' into them. The focus choice below depends on TBYear having been filled.
-        InitPorcetter.ExpandData()
+        InitProcessor.ExpandData()
         '初期フォーカス
         If iryouhiChild.TBYear.Text = "" Then
             ' With no fiscal year yet, input starts at the year field.
@@ -254,8 +254,8 @@ Public Class MainWindow
         selfMedicChild.StartPosition = FormStartPosition.Manual
         selfMedicChild.Show()
         '全データ展開
-        Dim InitPorcetter As New InitProc
-        InitPorcetter.ExpandData()
+        Dim InitProcessor As New InitProc
+        InitProcessor.ExpandData()
         '初期フォーカス
         If selfMedicChild.TBYear.Text = "" Then
             selfMedicChild.TBYear.Focus()
@@ -285,8 +285,8 @@ Public Class MainWindow
         joutoShotokuChild.StartPosition = FormStartPosition.Manual
         joutoShotokuChild.Show()
         '全データ展開
-        Dim InitPorcetter As New InitProc
-        InitPorcetter.ExpandData()
+        Dim InitProcessor As New InitProc
+        InitProcessor.ExpandData()
         '初期フォーカス
         If joutoShotokuChild.TBYear.Text = "" Then
             joutoShotokuChild.TBYear.Focus()
@@ -366,8 +366,8 @@ Public Class MainWindow
                 attributes = attributes And Not FileAttributes.ReadOnly
                 System.IO.File.SetAttributes(sfd.FileName, attributes)
 
-            Catch ex As IOException
-                ' Only IOException is handled here. The backup copies the last saved file, so
+            Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ArgumentException
+                ' IOException and ArgumentException are handled here. The backup copies the last saved file, so
                 ' edits not yet saved are not in it.
                 MessageBox.Show("データのバックアップ時にエラーが発生しました。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -402,7 +402,7 @@ Public Class MainWindow
 
             '選択したファイルパスをコピー先にコピーする
             'コピー先が存在しないディレクトリだった場合、エラーになるため中断
-            Dim initPorcetter As New InitProc
+            Dim initProcessor As New InitProc
             Dim xmlProcessor As New XmlProc
             ' The tool's folder under the profile, with a trailing separator so "DATA" and "CONF"
             ' can be appended directly.
@@ -424,7 +424,7 @@ Public Class MainWindow
             End If
 
             'データ選択の段階でエラーがある場合は中断
-            If initPorcetter.XmlFileRead(findDir.FileName) <> 0 Then
+            If initProcessor.XmlFileRead(findDir.FileName) <> 0 Then
                 ' A non-zero XmlFileRead result means the file could not be read. This is checked
                 ' before copying, so an unreadable file never lands in DATA.
                 MessageBox.Show("データファイルが破損しています。" + vbCrLf +
@@ -572,7 +572,7 @@ Public Class MainWindow
             End If
 
             '即時データ反映を行う為、コピーしたデータファイルを読み込み再展開する
-            If initPorcetter.XmlFileRead(copyToPath) <> 0 Then
+            If initProcessor.XmlFileRead(copyToPath) <> 0 Then
                 ' Reached when the file now at copyToPath cannot be read back into the DTO. On
                 ' success it is expanded below, so the screens show the restored data without a
                 ' restart.
@@ -587,7 +587,7 @@ Public Class MainWindow
                 Exit Sub
             End If
             'データ展開
-            initPorcetter.ExpandData()
+            initProcessor.ExpandData()
 
             '最終更新日データの更新を行う
             Dim dirPath2 As String = System.IO.Path.GetDirectoryName(copyToPath)
@@ -660,7 +660,7 @@ Public Class MainWindow
         If findFile.ShowDialog() <> DialogResult.Cancel Then    'キャンセル以外であればOK
 
             '取得した内容を展開
-            Dim initPorcetter As New InitProc
+            Dim initProcessor As New InitProc
             Dim xmlProcessor As New XmlProc
 
             Dim confUserPassWithoutFileName As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) + Path.DirectorySeparatorChar + "BlueReturnA\IryouhiMeisai\"
@@ -669,14 +669,14 @@ Public Class MainWindow
 
             'バックアップと異なり、事前にデータの存在確認や復元を行わない
             'ファイル選択なので最終更新データ内の現在データのパスの更新処理を行う
-            If initPorcetter.XmlFileRead(findFile.FileName) <> 0 Then
+            If initProcessor.XmlFileRead(findFile.FileName) <> 0 Then
                 ' For an unreadable file, the data path in the configuration is cleared and work
                 ' restarts on an empty DTO. The SaveConfXml result is not checked on this path.
-                MessageBox.Show(initPorcetter.ErrMsg,
+                MessageBox.Show(initProcessor.ErrMsg,
                                 "ＢＲＡ医療費等明細ツール",
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Error)
-                WriteLog(initPorcetter.ErrMsg, Nothing)
+                WriteLog(initProcessor.ErrMsg, Nothing)
                 xmlProcessor.SaveConfXml(confUserPass, "")
                 iryouhiDTO = New IryouhiDTO
                 iryouhiDTO.MCNMedicAmountStr = "NotTag"
@@ -688,7 +688,7 @@ Public Class MainWindow
             End If
 
             'データ展開
-            initPorcetter.ExpandData()
+            initProcessor.ExpandData()
 
             'XMLファイル情報の最終更新日情報を更新する
             If File.Exists(confUserPass) Then
@@ -890,6 +890,7 @@ Public Class MainWindow
 
                 '会計年度、事業主が変更されていた場合、処理を分ける
                 Dim saveFileName As String
+                Dim renamed As Boolean = False
                 ' The year text is compared as a number with the DTO's year. Any difference gives
                 ' a new file name of the form <year>_<owner>_医療費明細_<yyyyMMddHHmmss>.xml, e.g. year
                 ' 2023 and owner A give 2023_A_医療費明細_ followed by 14 timestamp digits. YearChgFlg
@@ -914,23 +915,25 @@ Public Class MainWindow
                     If "".Equals(Me.lastTimeUsedXMLFileName) Then
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + iryouhiChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
-                        saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(iryouhiChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        saveFileName = CStr(iryouhiDTO.Year) + "_" + iryouhiChild.TBJigyosyaName.Text + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        ' The existing file is renamed before saving, so the owner change does not
+                        ' leave a file under the old name. File.Move throws when the target already
+                        ' exists or the source is missing.
+                        Try
+                            '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
+                            Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
+                            System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                            renamed = True
+                        Catch ex As System.Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                        "ＢＲＡ医療費等明細ツール",
+                                        MessageBoxButtons.OK,
+                                        MessageBoxIcon.Error)
+                            WriteLog("システムエラーが発生しました。", ex)
+                            e.Cancel = True
+                            Exit Sub
+                        End Try
                     End If
-                    ' The existing file is renamed before saving, so the owner change does not
-                    ' leave a file under the old name. File.Move throws when the target already
-                    ' exists or the source is missing.
-                    Try
-                        '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
-                        Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
-                        System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
-                    Catch ex As System.Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                    "ＢＲＡ医療費等明細ツール",
-                                    MessageBoxButtons.OK,
-                                    MessageBoxIcon.Error)
-                        WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     '会計年度、事業主に変更がなければ最終更新日のファイル名で保存する
                     saveFileName = Me.lastTimeUsedXMLFileName + ".xml"
@@ -959,6 +962,14 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -1145,6 +1156,7 @@ Public Class MainWindow
 
                 '会計年度、事業主が変更されていた場合、処理を分ける
                 Dim saveFileName As String
+                Dim renamed As Boolean = False
                 ' The same naming rules as the medical-expense branch, and the same "医療費明細"
                 ' pattern, because all screens save into one file.
                 If CType(selfMedicChild.TBYear.Text, Double) <> iryouhiDTO.Year Then
@@ -1162,20 +1174,22 @@ Public Class MainWindow
                     If "".Equals(Me.lastTimeUsedXMLFileName) Then
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + selfMedicChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
-                        saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(selfMedicChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        saveFileName = CStr(iryouhiDTO.Year) + "_" + selfMedicChild.TBJigyosyaName.Text + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        Try
+                            '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
+                            Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
+                            System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                            renamed = True
+                        Catch ex As System.Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                        "ＢＲＡ医療費等明細ツール",
+                                        MessageBoxButtons.OK,
+                                        MessageBoxIcon.Error)
+                            WriteLog("システムエラーが発生しました。", ex)
+                            e.Cancel = True
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
-                        Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
-                        System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
-                    Catch ex As System.Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                    "ＢＲＡ医療費等明細ツール",
-                                    MessageBoxButtons.OK,
-                                    MessageBoxIcon.Error)
-                        WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     '会計年度、事業主に変更がなければ最終更新日のファイル名で保存する
                     saveFileName = Me.lastTimeUsedXMLFileName + ".xml"
@@ -1200,6 +1214,14 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -1385,6 +1407,7 @@ Public Class MainWindow
 
                 '会計年度、事業主が変更されていた場合、処理を分ける
                 Dim saveFileName As String
+                Dim renamed As Boolean = False
                 If CType(joutoShotokuChild.TBYear.Text, Double) <> iryouhiDTO.Year Then
                     If iryouhiDTO.Year <> Nothing Then
                         ' This notice does not mention cleared amounts. YearChgFlg clears inputs
@@ -1402,20 +1425,22 @@ Public Class MainWindow
                     If "".Equals(Me.lastTimeUsedXMLFileName) Then
                         saveFileName = CStr(iryouhiDTO.Year) + "_" + joutoShotokuChild.TBJigyosyaName.Text + "_" + "医療費明細" + "_" + Now.ToString("yyyyMMddHHmmss") + ".xml"
                     Else
-                        saveFileName = CStr(iryouhiDTO.Year) + "_" + CType(joutoShotokuChild.TBJigyosyaName.Text, String) + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        saveFileName = CStr(iryouhiDTO.Year) + "_" + joutoShotokuChild.TBJigyosyaName.Text + Me.lastTimeUsedXMLFileName.Substring(Len(iryouhiDTO.Year) + Len(iryouhiDTO.User) + 1) + ".xml"
+                        Try
+                            '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
+                            Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
+                            System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
+                            renamed = True
+                        Catch ex As System.Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
+                                        "ＢＲＡ医療費等明細ツール",
+                                        MessageBoxButtons.OK,
+                                        MessageBoxIcon.Error)
+                            WriteLog("システムエラーが発生しました。", ex)
+                            e.Cancel = True
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        '事業主名が異なる場合、上書き保存の前にファイルの事業主名とひも付いたファイル名を変更する
-                        Dim movePath As String = System.IO.Path.Combine(dirPath, saveFileName)
-                        System.IO.File.Move(Me.lastTimeUsedXMLFileFullPath, movePath)
-                    Catch ex As System.Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。",
-                                    "ＢＲＡ医療費等明細ツール",
-                                    MessageBoxButtons.OK,
-                                    MessageBoxIcon.Error)
-                        WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     '会計年度、事業主に変更がなければ最終更新日のファイル名で保存する
                     saveFileName = Me.lastTimeUsedXMLFileName + ".xml"
@@ -1439,6 +1464,14 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
+                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                        If renamed Then
+                            Try
+                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
+                            Catch ex As Exception
+                                WriteLog("システムエラーが発生しました。", ex)
+                            End Try
+                        End If
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -2004,76 +2037,77 @@ Public Class MainWindow
     ''' <returns>保存先指定を中断した場合、false以上の場合、true</returns>
     Public Function SaveError(ByRef saveDirPath As String, ByRef saveFileName As String) As Boolean
         '保存先を選択する（ファイル名と拡張子は既存ファイルと同じもの）
-        Dim sfd As New SaveFileDialog()
-        ' The suggested name is the last-used name with ".xml". The ByRef arguments change only
-        ' when True is returned.
-        sfd.FileName = Me.lastTimeUsedXMLFileName + ".xml"
-        sfd.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}" 'デスクトップ
-        sfd.Filter = "XMLファイル(*.xml)|*.xml"
-        sfd.FilterIndex = 1
-        sfd.Title = "保存先を選択してください"
-        sfd.RestoreDirectory = True
-        sfd.OverwritePrompt = True
-        sfd.CheckPathExists = True
-        ' Cancel returns False and leaves the arguments untouched.
-        If sfd.ShowDialog() = DialogResult.Cancel Then
-            Return False
-        Else
+        Using sfd As New SaveFileDialog()
+            ' The suggested name is the last-used name with ".xml". The ByRef arguments change only
+            ' when True is returned.
+            sfd.FileName = Me.lastTimeUsedXMLFileName + ".xml"
+            sfd.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}" 'デスクトップ
+            sfd.Filter = "XMLファイル(*.xml)|*.xml"
+            sfd.FilterIndex = 1
+            sfd.Title = "保存先を選択してください"
+            sfd.RestoreDirectory = True
+            sfd.OverwritePrompt = True
+            sfd.CheckPathExists = True
+            ' Cancel returns False and leaves the arguments untouched.
+            If sfd.ShowDialog() = DialogResult.Cancel Then
+                Return False
+            Else
 
-            'ファイル保存
+                'ファイル保存
 
-            If System.IO.File.Exists(Me.lastTimeUsedXMLFileFullPath) Then    '後に作成したファイルの代入などで事業主、年度が変更されていた場合対策
-                Try
-                    '保存に失敗したファイルと同じパスが選択された場合はエラーとする
-                    If Me.lastTimeUsedXMLFileFullPath.Equals(sfd.FileName) Then
+                If System.IO.File.Exists(Me.lastTimeUsedXMLFileFullPath) Then    '後に作成したファイルの代入などで事業主、年度が変更されていた場合対策
+                    Try
+                        '保存に失敗したファイルと同じパスが選択された場合はエラーとする
+                        If Me.lastTimeUsedXMLFileFullPath.Equals(sfd.FileName) Then
+                            MessageBox.Show("データのバックアップ時にエラーが発生しました。",
+                                            "ＢＲＡ医療費等明細ツール",
+                                            MessageBoxButtons.OK,
+                                            MessageBoxIcon.Error)
+                            WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
+                            Return False
+                        End If
+                        Dim xmlProcessor As New XmlProc
+                        ' A failed SaveXml is logged but not shown here, because both callers display
+                        ' their own message for a False result.
+                        If Not xmlProcessor.SaveXml(sfd.FileName) Then
+                            WriteLog("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
+                                     "保存を行う場合は別途保存先を指定してください。", Nothing)
+                            Return False
+                        End If
+                        ' Directory and name are handed back separately, and callers recombine them
+                        ' with Path.Combine or a separator.
+                        saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
+                        saveFileName = System.IO.Path.GetFileName(sfd.FileName)
+
+                    Catch ex As IOException
                         MessageBox.Show("データのバックアップ時にエラーが発生しました。",
                                         "ＢＲＡ医療費等明細ツール",
                                         MessageBoxButtons.OK,
                                         MessageBoxIcon.Error)
                         WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
                         Return False
-                    End If
+                    End Try
+                Else
                     Dim xmlProcessor As New XmlProc
-                    ' A failed SaveXml is logged but not shown here, because both callers display
-                    ' their own message for a False result.
-                    If Not xmlProcessor.SaveXml(sfd.FileName) Then
+                    ' Combining the directory and file name rebuilds the same path the dialog
+                    ' returned.
+                    Dim SaveFilePath As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileName(sfd.FileName))
+                    If Not xmlProcessor.SaveXml(SaveFilePath) Then
                         WriteLog("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                  "保存を行う場合は別途保存先を指定してください。", Nothing)
                         Return False
                     End If
-                    ' Directory and name are handed back separately, and callers recombine them
-                    ' with Path.Combine or a separator.
                     saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
                     saveFileName = System.IO.Path.GetFileName(sfd.FileName)
-
-                Catch ex As IOException
-                    MessageBox.Show("データのバックアップ時にエラーが発生しました。",
-                                    "ＢＲＡ医療費等明細ツール",
-                                    MessageBoxButtons.OK,
-                                    MessageBoxIcon.Error)
-                    WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
-                    Return False
-                End Try
-            Else
-                Dim xmlProcessor As New XmlProc
-                ' Combining the directory and file name rebuilds the same path the dialog
-                ' returned.
-                Dim SaveFilePath As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileName(sfd.FileName))
-                If Not xmlProcessor.SaveXml(SaveFilePath) Then
-                    WriteLog("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
-                             "保存を行う場合は別途保存先を指定してください。", Nothing)
-                    Return False
                 End If
-                saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
-                saveFileName = System.IO.Path.GetFileName(sfd.FileName)
+                ' Every successful path ends with this notice of the location used.
+                MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" + vbCrLf + sfd.FileName,
+                                "ＢＲＡ医療費等明細ツール",
+                                MessageBoxButtons.OK,
+                                MessageBoxIcon.Warning)
+                Return True
             End If
-            ' Every successful path ends with this notice of the location used.
-            MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" + vbCrLf + sfd.FileName,
-                            "ＢＲＡ医療費等明細ツール",
-                            MessageBoxButtons.OK,
-                            MessageBoxIcon.Warning)
-            Return True
-        End If
+        End Using
 
     End Function
 

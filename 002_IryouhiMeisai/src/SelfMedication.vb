@@ -18,6 +18,7 @@ Public Class SelfMedication
     Private Declare Function HideCaret Lib "user32.dll" (ByVal hwnd As IntPtr) As Boolean
     Private Sub BtnSelfMedicToSave_Click(sender As Object, e As EventArgs) Handles BtnSelfMedicToSave.Click
         Dim saveFullPath As String = ""
+        Dim renamed As Boolean = False
         Dim saveDirPath As String = ""
         Dim saveFileName As String = ""
         Dim errMsg As String = ""
@@ -59,19 +60,20 @@ Public Class SelfMedication
                     ' part starts at "_医療費明細_". lastTimeUsedXMLFileName carries no ".xml", so the
                     ' extension is appended here.
                     saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
-                End If
 
-                Try
-                    'パス名を結合する
-                    Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
-                    '変更前のファイルを名前を変更して移動
-                    File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
-                Catch ex As Exception
-                    MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    '例外が発生した時の処理
-                    LogProc.WriteLog("システムエラーが発生しました。", ex)
-                    Exit Sub
-                End Try
+                    Try
+                        'パス名を結合する
+                        Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
+                        '変更前のファイルを名前を変更して移動
+                        File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
+                        renamed = True
+                    Catch ex As Exception
+                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        '例外が発生した時の処理
+                        LogProc.WriteLog("システムエラーが発生しました。", ex)
+                        Exit Sub
+                    End Try
+                End If
             Else
                 ' With the same year and user, the save overwrites the last-used file.
                 saveFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
@@ -89,6 +91,14 @@ Public Class SelfMedication
             ' with the folder and name the user picked, so the config and last-used info below
             ' point at that file.
             If SaveError(saveDirPath, saveFileName) = False Then
+                '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                If renamed Then
+                    Try
+                        File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                    Catch ex As Exception
+                        LogProc.WriteLog("システムエラーが発生しました。", ex)
+                    End Try
+                End If
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "一時保存に失敗しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "一時保存に失敗しました。", Nothing)
                 Exit Sub
@@ -164,6 +174,7 @@ Public Class SelfMedication
         ' through and keeps the screen open.
         If messageBoxResult = vbYes Then
             Dim saveFullPath As String = ""
+            Dim renamed As Boolean = False
             Dim saveDirPath As String = ""
             Dim saveFileName As String = ""
 
@@ -193,18 +204,19 @@ Public Class SelfMedication
                         saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & "_医療費明細_" & Now.ToString("yyyyMMddHHmmss") & ".xml"
                     Else
                         saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                        Try
+                            'パス名を結合する
+                            Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
+                            '変更前のファイルを名前を変更して移動
+                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
+                            renamed = True
+                        Catch ex As Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            '例外が発生した時の処理
+                            LogProc.WriteLog("システムエラーが発生しました。", ex)
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        'パス名を結合する
-                        Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
-                        '変更前のファイルを名前を変更して移動
-                        File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
-                    Catch ex As Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        '例外が発生した時の処理
-                        LogProc.WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     saveFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
                 End If
@@ -218,6 +230,14 @@ Public Class SelfMedication
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                 If SaveError(saveDirPath, saveFileName) = False Then
+                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                    If renamed Then
+                        Try
+                            File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                        Catch ex As Exception
+                            LogProc.WriteLog("システムエラーが発生しました。", ex)
+                        End Try
+                    End If
                     ' When both saves fail, the user may leave for the menu and discard the input,
                     ' or stay on the screen.
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
@@ -275,6 +295,7 @@ Public Class SelfMedication
 
     Private Sub BtnSelfMedicToPrint_Click(sender As Object, e As EventArgs) Handles BtnSelfMedicToPrint.Click
         Dim saveFullPath As String = ""
+        Dim renamed As Boolean = False
         Dim saveDirPath As String = ""
         Dim saveFileName As String = ""
         Dim errMsg As String = ""
@@ -304,18 +325,19 @@ Public Class SelfMedication
                         saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & "_医療費明細_" & Now.ToString("yyyyMMddHHmmss") & ".xml"
                     Else
                         saveFileName = MainWindow.iryouhiDTO.Year & "_" & TBJigyosyaName.Text & MainWindow.lastTimeUsedXMLFileName.Substring(Len(MainWindow.iryouhiDTO.Year) + Len(MainWindow.iryouhiDTO.User) + 1) & ".xml"
+                        Try
+                            'パス名を結合する
+                            Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
+                            '変更前のファイルを名前を変更して移動
+                            File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
+                            renamed = True
+                        Catch ex As Exception
+                            MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            '例外が発生した時の処理
+                            LogProc.WriteLog("システムエラーが発生しました。", ex)
+                            Exit Sub
+                        End Try
                     End If
-                    Try
-                        'パス名を結合する
-                        Dim beforeFullPath As String = Path.Combine(saveDirPath, saveFileName)
-                        '変更前のファイルを名前を変更して移動
-                        File.Move(MainWindow.lastTimeUsedXMLFileFullPath, beforeFullPath)
-                    Catch ex As Exception
-                        MessageBox.Show("事業主名変更にともなうデータファイル名の変更処理でエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        '例外が発生した時の処理
-                        LogProc.WriteLog("システムエラーが発生しました。", ex)
-                        Exit Sub
-                    End Try
                 Else
                     saveFileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
                 End If
@@ -329,6 +351,14 @@ Public Class SelfMedication
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                 If SaveError(saveDirPath, saveFileName) = False Then
+                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
+                    If renamed Then
+                        Try
+                            File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
+                        Catch ex As Exception
+                            LogProc.WriteLog("システムエラーが発生しました。", ex)
+                        End Try
+                    End If
                     ' When both the normal save and the fallback save fail, printing of this
                     ' statement may still go ahead.
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "印刷処理を実行してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
@@ -617,7 +647,7 @@ Public Class SelfMedication
     Private Sub TBJigyosyaName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBJigyosyaName.KeyPress
         ' Typing is refused once the byte count exceeds MaxLength. Text that reaches the limit is
         ' trimmed by TextChanged.
-        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBJigyosyaName.Text) > TBJigyosyaName.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
+        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBJigyosyaName.Text) >= TBJigyosyaName.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
@@ -887,7 +917,7 @@ Public Class SelfMedication
     End Sub
 
     Private Sub TBOther_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBOther.KeyPress
-        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBOther.Text) > TBOther.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
+        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBOther.Text) >= TBOther.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
@@ -943,7 +973,7 @@ Public Class SelfMedication
     End Sub
 
     Private Sub TBHakkosya_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TBHakkosya.KeyPress
-        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBHakkosya.Text) > TBHakkosya.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
+        If System.Text.Encoding.GetEncoding("shift_jis").GetByteCount(TBHakkosya.Text) >= TBHakkosya.MaxLength AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
@@ -1177,37 +1207,55 @@ Public Class SelfMedication
     ''' name.
     ''' </summary>
     Public Function SaveError(ByRef saveDirPath As String, ByRef saveFileName As String) As Boolean
-        Dim sfd As New SaveFileDialog()
+        Using sfd As New SaveFileDialog()
 
-        '既定のファイル名を指定する
-        sfd.FileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
-        '保存先のフォルダ
-        sfd.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}"
-        '[ファイルの種類]に表示される選択肢を指定する
-        sfd.Filter = "XMLファイル(*.xml)|*.xml"
-        sfd.FilterIndex = 1
-        'タイトルを設定する
-        sfd.Title = "保存先を選択してください"
-        'ダイアログを閉じる前に現在のディレクトリを復元する
-        sfd.RestoreDirectory = True
-        '既に存在するファイル名を指定したとき警告する
-        'デフォルトでTrueなので指定する必要はない
-        sfd.OverwritePrompt = True
-        '存在しないパスが指定されたとき警告する
-        'デフォルトでTrueなので指定する必要はない
-        sfd.CheckPathExists = True
+            '既定のファイル名を指定する
+            sfd.FileName = MainWindow.lastTimeUsedXMLFileName & ".xml"
+            '保存先のフォルダ
+            sfd.InitialDirectory = "::{20D04FE0-3AEA-1069-A2D8-08002B30309D}"
+            '[ファイルの種類]に表示される選択肢を指定する
+            sfd.Filter = "XMLファイル(*.xml)|*.xml"
+            sfd.FilterIndex = 1
+            'タイトルを設定する
+            sfd.Title = "保存先を選択してください"
+            'ダイアログを閉じる前に現在のディレクトリを復元する
+            sfd.RestoreDirectory = True
+            '既に存在するファイル名を指定したとき警告する
+            'デフォルトでTrueなので指定する必要はない
+            sfd.OverwritePrompt = True
+            '存在しないパスが指定されたとき警告する
+            'デフォルトでTrueなので指定する必要はない
+            sfd.CheckPathExists = True
 
-        ' Cancelling the dialog counts as failure, and the caller then reports that the temporary
-        ' save failed.
-        If sfd.ShowDialog() = DialogResult.Cancel Then
-            Return False
-        Else
-            ' Both branches write to the chosen path; only this branch catches IOException.
-            If System.IO.File.Exists(MainWindow.lastTimeUsedXMLFileFullPath) Then
-                Try
+            ' Cancelling the dialog counts as failure, and the caller then reports that the temporary
+            ' save failed.
+            If sfd.ShowDialog() = DialogResult.Cancel Then
+                Return False
+            Else
+                ' Both branches write to the chosen path; only this branch catches IOException.
+                If System.IO.File.Exists(MainWindow.lastTimeUsedXMLFileFullPath) Then
+                    Try
+                        Dim XmlProcObj As New XmlProc
+                        '保存処理実行
+                        If XmlProcObj.SaveXml(sfd.FileName) = False Then
+                            LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
+                            Return False
+                        Else
+                            'ファイルのパス（フォルダ部分と、選択したデータファイル名を設定）
+                            saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
+                            saveFileName = System.IO.Path.GetFileName(sfd.FileName)
+                        End If
+                    Catch ex As IOException
+                        MessageBox.Show("データのバックアップ時にエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        '例外が発生した時の処理
+                        LogProc.WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
+                        Return False
+                    End Try
+                Else
                     Dim XmlProcObj As New XmlProc
+                    Dim SaveFullPath As String = IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileName(sfd.FileName))
                     '保存処理実行
-                    If XmlProcObj.SaveXml(sfd.FileName) = False Then
+                    If XmlProcObj.SaveXml(SaveFullPath) = False Then
                         LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                         Return False
                     Else
@@ -1215,30 +1263,13 @@ Public Class SelfMedication
                         saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
                         saveFileName = System.IO.Path.GetFileName(sfd.FileName)
                     End If
-                Catch ex As IOException
-                    MessageBox.Show("データのバックアップ時にエラーが発生しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    '例外が発生した時の処理
-                    LogProc.WriteLog("データのバックアップ時にエラーが発生しました。", Nothing)
-                    Return False
-                End Try
-            Else
-                Dim XmlProcObj As New XmlProc
-                Dim SaveFullPath As String = IO.Path.Combine(System.IO.Path.GetDirectoryName(sfd.FileName), System.IO.Path.GetFileName(sfd.FileName))
-                '保存処理実行
-                If XmlProcObj.SaveXml(SaveFullPath) = False Then
-                    LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
-                    Return False
-                Else
-                    'ファイルのパス（フォルダ部分と、選択したデータファイル名を設定）
-                    saveDirPath = System.IO.Path.GetDirectoryName(sfd.FileName)
-                    saveFileName = System.IO.Path.GetFileName(sfd.FileName)
                 End If
-            End If
 
-            ' This message is shown only after the file has been written to the chosen path.
-            MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" & vbCrLf & sfd.FileName, "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Return True
-        End If
+                ' This message is shown only after the file has been written to the chosen path.
+                MessageBox.Show("データファイルの取得先へのファイル保存に失敗した為、以下へデータファイルを保存します。" & vbCrLf & sfd.FileName, "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Return True
+            End If
+        End Using
     End Function
 
     Private Sub TBTotalA_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles TBTotalA.MouseDown
