@@ -116,6 +116,18 @@ Public Class CommonProc
     End Sub
 
     ''' <summary>
+    ''' 事業者名変更でリネームしたデータファイルを元の名前に戻す
+    ''' </summary>
+    ''' <param name="renamedPath">リネーム後のデータファイルのパス</param>
+    Public Shared Sub RestoreRenamedDataFile(ByVal renamedPath As String)
+        Try
+            File.Move(renamedPath, MainWindow.lastTimeUsedXMLFileFullPath)
+        Catch ex As Exception
+            LogProc.WriteLog("システムエラーが発生しました。", ex)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' インポート/エクスポート時の&apos;及び&quot;を外すための処理
     ''' </summary>
     ''' <param name="FileName">ファイル名</param>

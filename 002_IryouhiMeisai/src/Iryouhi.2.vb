@@ -93,14 +93,7 @@ Partial Public Class Iryouhi
                          MessageBoxIcon.Error)
                     WriteLog("データファイルの作成および保存処理でエラーが発生しました。" &
                          vbCrLf & "一時保存に失敗しました。", Nothing)
-                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                    If renamed Then
-                        Try
-                            File.Move(newFileFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
-                        Catch ex As Exception
-                            WriteLog("システムエラーが発生しました。", ex)
-                        End Try
-                    End If
+                    If renamed Then RestoreRenamedDataFile(newFileFullPath)
                     Exit Sub
                 Else
                     ' The path is rebuilt from the folder and name after SaveError has succeeded,
@@ -298,14 +291,7 @@ Partial Public Class Iryouhi
 
                     '元ファイルと同ディレクトリに日時フォルダを作成して保存
                     If SaveError(newFilePath, newFileName) = False Then
-                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                        If renamed Then
-                            Try
-                                File.Move(newFileFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
-                            Catch ex As Exception
-                                WriteLog("システムエラーが発生しました。", ex)
-                            End Try
-                        End If
+                        If renamed Then RestoreRenamedDataFile(newFileFullPath)
                         'データファイル保存失敗を通知しない場合は、設定ファイル、メニューデータ検索。
                         If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" &
                              vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？",

@@ -78,14 +78,7 @@ Partial Public Class Iryouhi
 
                     '保存エラー時にセーブ先名前入力ポップアップ処理を行う
                     If SaveError(strSaveDirPath, strSaveFileName) = False Then
-                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                        If renamed Then
-                            Try
-                                File.Move(strSaveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
-                            Catch ex As Exception
-                                LogProc.WriteLog("システムエラーが発生しました。", ex)
-                            End Try
-                        End If
+                        If renamed Then RestoreRenamedDataFile(strSaveFullPath)
                         ' When SaveError returns False, printing is still offered, but the
                         ' configuration update below is skipped.
                         If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf & "印刷処理を実行してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then

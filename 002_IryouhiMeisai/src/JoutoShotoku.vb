@@ -122,14 +122,7 @@ Public Class JoutoShotoku
             LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
             ' On success SaveError replaces both ByRef arguments with the folder and name chosen.
             If MainWindow.SaveError(saveDirPath, saveFileName) = False Then
-                '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                If renamed Then
-                    Try
-                        File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
-                    Catch ex As Exception
-                        LogProc.WriteLog("システムエラーが発生しました。", ex)
-                    End Try
-                End If
+                If renamed Then RestoreRenamedDataFile(saveFullPath)
                 If kind = 1 Then
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
                         MainWindow.MenuShow(2, "Cancel")

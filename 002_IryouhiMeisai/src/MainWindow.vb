@@ -962,14 +962,7 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
-                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                        If renamed Then
-                            Try
-                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
-                            Catch ex As Exception
-                                WriteLog("システムエラーが発生しました。", ex)
-                            End Try
-                        End If
+                        If renamed Then RestoreRenamedDataFile(saveFilePath)
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -1214,14 +1207,7 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
-                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                        If renamed Then
-                            Try
-                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
-                            Catch ex As Exception
-                                WriteLog("システムエラーが発生しました。", ex)
-                            End Try
-                        End If
+                        If renamed Then RestoreRenamedDataFile(saveFilePath)
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",
@@ -1464,14 +1450,7 @@ Public Class MainWindow
                     'ファイルの保存と最終更新データのパス情報の更新処理を子画面上で行う
                     '保存先の指定が中断された場合は終了
                     If Not SaveError(dirPath, saveFileName) Then
-                        '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                        If renamed Then
-                            Try
-                                System.IO.File.Move(saveFilePath, Me.lastTimeUsedXMLFileFullPath)
-                            Catch ex As Exception
-                                WriteLog("システムエラーが発生しました。", ex)
-                            End Try
-                        End If
+                        If renamed Then RestoreRenamedDataFile(saveFilePath)
                         MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" + vbCrLf +
                                     "アプリケーションを終了します。",
                                 "ＢＲＡ医療費等明細ツール",

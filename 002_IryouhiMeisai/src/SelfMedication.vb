@@ -91,14 +91,7 @@ Public Class SelfMedication
             ' with the folder and name the user picked, so the config and last-used info below
             ' point at that file.
             If SaveError(saveDirPath, saveFileName) = False Then
-                '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                If renamed Then
-                    Try
-                        File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
-                    Catch ex As Exception
-                        LogProc.WriteLog("システムエラーが発生しました。", ex)
-                    End Try
-                End If
+                If renamed Then RestoreRenamedDataFile(saveFullPath)
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "一時保存に失敗しました。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "一時保存に失敗しました。", Nothing)
                 Exit Sub
@@ -230,14 +223,7 @@ Public Class SelfMedication
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                 If SaveError(saveDirPath, saveFileName) = False Then
-                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                    If renamed Then
-                        Try
-                            File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
-                        Catch ex As Exception
-                            LogProc.WriteLog("システムエラーが発生しました。", ex)
-                        End Try
-                    End If
+                    If renamed Then RestoreRenamedDataFile(saveFullPath)
                     ' When both saves fail, the user may leave for the menu and discard the input,
                     ' or stay on the screen.
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "入力情報を破棄してメニュー画面へ遷移してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
@@ -351,14 +337,7 @@ Public Class SelfMedication
                 MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 LogProc.WriteLog("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "保存を行う場合は別途保存先を指定してください。", Nothing)
                 If SaveError(saveDirPath, saveFileName) = False Then
-                    '事業者名変更でリネームしたデータファイルを元の名前に戻す
-                    If renamed Then
-                        Try
-                            File.Move(saveFullPath, MainWindow.lastTimeUsedXMLFileFullPath)
-                        Catch ex As Exception
-                            LogProc.WriteLog("システムエラーが発生しました。", ex)
-                        End Try
-                    End If
+                    If renamed Then RestoreRenamedDataFile(saveFullPath)
                     ' When both the normal save and the fallback save fail, printing of this
                     ' statement may still go ahead.
                     If MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" & vbCrLf & "印刷処理を実行してもよろしいですか？", "ＢＲＡ医療費等明細ツール", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = vbYes Then
