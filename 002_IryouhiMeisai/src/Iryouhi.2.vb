@@ -86,6 +86,7 @@ Partial Public Class Iryouhi
 
                 '元ファイルと同ディレクトリに日時フォルダを作成して保存
                 If SaveError(newFilePath, newFileName) = False Then
+                    If renamed Then RestoreRenamedDataFile(newFileFullPath)
                     MessageBox.Show("データファイルの作成および保存処理でエラーが発生しました。" &
                          vbCrLf & "一時保存に失敗しました。",
                          "ＢＲＡ医療費等明細ツール",
@@ -93,7 +94,6 @@ Partial Public Class Iryouhi
                          MessageBoxIcon.Error)
                     WriteLog("データファイルの作成および保存処理でエラーが発生しました。" &
                          vbCrLf & "一時保存に失敗しました。", Nothing)
-                    If renamed Then RestoreRenamedDataFile(newFileFullPath)
                     Exit Sub
                 Else
                     ' The path is rebuilt from the folder and name after SaveError has succeeded,

@@ -367,8 +367,8 @@ Public Class MainWindow
                 System.IO.File.SetAttributes(sfd.FileName, attributes)
 
             Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ArgumentException
-                ' IOException and ArgumentException are handled here. The backup copies the last saved file, so
-                ' edits not yet saved are not in it.
+                ' IOException and ArgumentException are handled here. The backup copies the last
+                ' saved file, so edits not yet saved are not in it.
                 MessageBox.Show("データのバックアップ時にエラーが発生しました。",
                                 "ＢＲＡ医療費等明細ツール",
                                 MessageBoxButtons.OK,

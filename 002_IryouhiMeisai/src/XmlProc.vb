@@ -1878,8 +1878,8 @@ Public Class XmlProc
 
             ' YEAR and NAME are read without a presence check, so a file lacking either throws
             ' here. A non-empty YEAR must hold text that CInt accepts, and an empty one leaves the
-            ' default of a new IryouhiDTO. NAME went through Sanitize on save and
-            ' so goes through DecSanitize here.
+            ' default of a new IryouhiDTO. NAME went through Sanitize on save and so goes through
+            ' DecSanitize here.
             If Not "".Equals(.SelectSingleNode("YEAR").InnerText) Then
                 iryouhi.Year = CInt(.SelectSingleNode("YEAR").InnerText)
             End If
