@@ -129,7 +129,7 @@ Imports System.Security.AccessControl
 
                 Dim rule As FileSystemAccessRule = _
                     New FileSystemAccessRule(New NTAccount("Users"), _
-                              FileSystemRights.FullControl, _
+                              FileSystemRights.ReadAndExecute, _
                               InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit, _
                               PropagationFlags.None, _
                               AccessControlType.Allow)
@@ -153,7 +153,7 @@ Imports System.Security.AccessControl
         Me.messageMap.Add(CODE_INFO_CUSTOMISE_SUCCESS, "I-000  CUSTOMISE  インストーラカスタマイズが正常に終了しました。")
         Me.messageMap.Add(CODE_ERROR_INITGLOBAL_FAILED, "E-001  CUSTOMISE  グローバル変数の初期化が失敗しました。")
         Me.messageMap.Add(CODE_ERROR_DESCTOP_FAILED, "E-006  CUSTOMISE  デスクトップショートカットの整理に失敗しました。")
-        Me.messageMap.Add(CODE_ERROR_FILE_ACCESS, "E-007  CUSTOMISE  ログ出力先へのUsersグループのフルコントロール権限付与に失敗しました。")
+        Me.messageMap.Add(CODE_ERROR_FILE_ACCESS, "E-007  CUSTOMISE  ログ出力先へのUsersグループの読み取りと実行の権限付与に失敗しました。")
         Me.messageMap.Add(CODE_ERROR_CUSTOMISE_UNSUCCESS, "E-099  CUSTOMISE  想定外のエラーが発生しました。ユーザーサポートにお問合せ下さい。")
     End Sub
 
